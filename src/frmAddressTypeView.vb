@@ -1,0 +1,97 @@
+Imports ptt = DeKlarit.PatientTrackingBusinessObjects
+Imports pttl = DeKlarit.PatientTrackingUILayer
+Imports pttcmn = DeKlarit.PatientTracking.Common
+Imports Deklarit.Resources
+
+Public Class frmAddressTypeView
+
+
+#Region "Global Declarations"
+
+    Private Sub PopulateDG(ByVal strType As String)
+
+        Dim ds As DataSet = clsDatabaseFunctions.AddressTypeGetDataset(strType, True)
+
+        dg.DataSource = ds
+        dg.DataBind()
+
+    End Sub
+
+#End Region
+
+#Region "dg Events"
+
+    Private Sub dg_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dg.InitializeLayout
+        dg.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Rounded1Etched
+        ' Column 0 holds the ID that Update and Delete read, so the column order must stay fixed.
+        dg.DisplayLayout.Bands(0).Columns(0).Hidden = True
+        dg.DisplayLayout.Bands(0).Columns(2).Hidden = True
+    End Sub
+
+#End Region
+
+#Region "Form Events"
+
+    Private Sub frmAttachmentTypeView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        PopulateDG("")
+
+    End Sub
+
+#End Region
+
+#Region "Control Events"
+
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+
+        PopulateDG(txtType.Text)
+
+    End Sub
+
+    Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
+
+        Dim val
+        ' Dispatch matches the item's Text, not its Key, so renaming a panel item's caption stops
+        ' its action.
+        Select Case e.Item.Text
+            Case "Insert"
+                gAddressTypeID = 0
+                Dim frmEdit As New frmAddressTypeEdit
+                ' ShowDialog blocks, so the refresh below runs only after the dialog closes.
+                frmEdit.ShowDialog()
+
+            Case "Update"
+                val = dg.ActiveRow.Cells(0).Value
+                Try
+                    ' A value that will not convert falls back to 0, the same ID Insert uses.
+                    gAddressTypeID = CInt(val)
+                Catch ex As Exception
+                    gAddressTypeID = 0
+                End Try
+                Dim frmEdit As New frmAddressTypeEdit
+                frmEdit.ShowDialog()
+
+            Case "Delete"
+                Dim msgRes = MsgBox("Are you sure you want to delete Address Type?", MsgBoxStyle.OkCancel, "Deleting Address Type")
+                Select Case msgRes
+                    Case MsgBoxResult.Ok
+                        val = dg.ActiveRow.Cells(0).Value
+                        Try
+                            clsDatabaseFunctions.AddressTypeUpdateStatus(CInt(val), CStr(False))
+                        Catch ex As Exception
+
+                        End Try
+                End Select
+            Case Else
+
+
+        End Select
+
+        ' Runs after every click, including a cancelled delete, and keeps the current search text.
+        PopulateDG(txtType.Text)
+
+    End Sub
+
+#End Region
+
+End Class

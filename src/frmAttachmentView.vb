@@ -1,0 +1,82 @@
+Public Class frmAttachmentView
+
+    Private Sub PopulateDG(ByVal intID As Integer)
+
+        Dim ds As DataSet
+        ds = clsDatabaseFunctions.AttachmentGetDataset(intID)
+        dg.DataSource = ds
+        dg.DataBind()
+    End Sub
+
+    Private Sub dg_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dg.InitializeLayout
+
+    End Sub
+
+    Private Sub frmAttachmentView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        PopulateDG(gAttachmentForiegnID)
+    End Sub
+
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+        PopulateDG(gAttachmentForiegnID)
+    End Sub
+
+    Private Sub UltraExplorerBar1_ItemClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
+
+        ' Items are matched on their Text, not their Key, so renaming an item's caption in the
+        ' designer stops it reaching its branch.
+        Select Case e.Item.Text
+
+            Case "Insert"
+                gAttachmentTypeID = 0
+                Dim edit As New frmAttachmentEdit
+                edit.ShowDialog()
+
+            Case "Update"
+                Dim ID As Object
+                ID = dg.ActiveRow.Cells(0).Value
+
+                Try
+                    ' If cell 0 does not convert to Integer, the ID falls back to 0, the same
+                    ' value Insert sets.
+                    gAttachmentTypeID = CType(ID, Integer)
+                Catch ex As Exception
+                    gAttachmentTypeID = 0
+                End Try
+
+                Dim edit As New frmAttachmentEdit
+                edit.ShowDialog()
+
+            Case "Delete"
+                Dim res As MsgBoxResult = MsgBox("Are you sure you want to delete Attachment?", MsgBoxStyle.OkCancel, "Deleting Attachment")
+                Select Case res
+                    Case MsgBoxResult.Ok
+
+                        Dim ds As New DeKlaritPatientTracking.xAttachmentDataSet
+                        Dim da As New DeKlaritPatientTracking.xAttachmentDataAdapter
+                        Dim ID As Object
+
+                        ID = dg.ActiveRow.Cells(0).Value
+
+                        Try
+                            ' The deletion reaches the database only through Update. Any failure
+                            ' is not reported, and the grid still reloads.
+                            da.Fill(ds, ID)
+
+                            ds.xAttachment(0).Delete()
+                            da.Update(ds)
+                        Catch ex As Exception
+
+                        End Try
+
+                End Select
+
+            Case Else
+
+        End Select
+
+        ' Runs after every item. ShowDialog blocks, so the grid reloads only once the edit dialog
+        ' has closed or the delete has finished.
+        PopulateDG(gAttachmentForiegnID)
+
+    End Sub
+End Class
