@@ -19,6 +19,8 @@ Public Class frmLogin
             If sLogonDataSet.Tables(0).Rows.Count = 1 Then
                 ' A gResult of 1 tells the caller the login succeeded; Cancel sets -1 instead.
                 ApplicationVariables.gResult = 1
+                ' The signed-in user is stamped onto every row LogError writes.
+                ApplicationVariables.gUserID = CInt(sLogonDataSet.Tables(0).Rows(0).Item("UserID"))
                 Me.Close()
             Else
                 MsgBox("Error Incorrect Logon", MsgBoxStyle.Information, "Error Incorrect Logon")

@@ -55,7 +55,7 @@ Public Class frmPatientBerlinPos
                 ' user is asked to select a record.
                 If dgBerlinPos.ActiveRow IsNot Nothing AndAlso dgBerlinPos.ActiveRow.Cells("PatientBerlinPosID").Value IsNot Nothing Then
                     Dim PatientBerlinPosID As Long = dgBerlinPos.ActiveRow.Cells("PatientBerlinPosID").Value
-                    ADMOSDSRV.clsDatabaseFunctions.PatientBerlinPosDelete(PatientBerlinPosID)
+                    clsDatabaseFunctions.PatientBerlinPosDelete(PatientBerlinPosID)
 
                 Else
                     MsgBox("Need to select a record to delete.", MsgBoxStyle.OkCancel, "No Record Selected")

@@ -176,7 +176,7 @@ Public Class frmPatientEdit
                 UpdatePatient(txtFirstName.Text, txtLastName.Text, cmbDOB.Value, strSex, Convert.ToDecimal(txtWeight.Text), cmbReferralDate.Value, cmbSite.Value, SleepStudyDate, Convert.ToDecimal(txtBMI.Text), Convert.ToDecimal(txtESS.Value), Convert.ToDecimal(txtBerlinPos.Value), Convert.ToDecimal(txtAHI.Text), lblCurrentStage.Text, lblCurrentStageOutcome.Text, txtNotes.Text, chkActive.Checked)
             Else
                 ' Therapy info fields start empty on insert.
-                InsertPatient(txtFirstName.Text, txtLastName.Text, cmbDOB.Value, strSex, Convert.ToDecimal(txtWeight.Text), cmbReferralDate.Value, cmbSite.Value, SleepStudyDate, Convert.ToDecimal(txtBMI.Text), Convert.ToDecimal(txtESS.Value), Convert.ToDecimal(txtBerlinPos.Value), Convert.ToDecimal(txtAHI.Text), lblCurrentStage.Text, lblCurrentStageOutcome.Text, txtNotes.Text, chkActive.Checked, "", "", "", Nothing, "", "")
+                InsertPatient(txtFirstName.Text, txtLastName.Text, cmbDOB.Value, strSex, Convert.ToDecimal(txtWeight.Text), cmbReferralDate.Value, cmbSite.Value, SleepStudyDate, Convert.ToDecimal(txtBMI.Text), Convert.ToDecimal(txtESS.Value), Convert.ToDecimal(txtBerlinPos.Value), Convert.ToDecimal(txtAHI.Text), lblCurrentStage.Text, lblCurrentStageOutcome.Text, txtNotes.Text, chkActive.Checked, "", "", "", "", "", "")
             End If
         Catch ex As Exception
             MsgBox("frmPatientEdit -> btnSaveExit_Click : " & ex.Message)
