@@ -65,9 +65,11 @@ Public Class frmAttachmentEdit
                 Exit Sub
             End If
 
-            Dim dsAttachment As New DataSet
+            Dim dsAttachment As New DeKlaritPatientTracking.xAttachmentDataSet
+            Dim daAttachment As New DeKlaritPatientTracking.xAttachmentDataAdapter
 
-            dsAttachment = clsDatabaseFunctions.AttachmentGetDataset(intAttachmentID)
+            ' AttachmentGetDataset lists by foreign ID, so the attachment is filled by its own ID.
+            daAttachment.Fill(dsAttachment, intAttachmentID)
 
             If dsAttachment.Tables(0).Rows.Count > 0 Then
                 Me.txtFileName.Text = dsAttachment.Tables(0).Rows(0).Item("AttachmentFileName")
@@ -93,7 +95,7 @@ Public Class frmAttachmentEdit
         Dim strFinalDestination As String
 
         Try
-            astrSplit = Split(txtFileName.Text, "\")
+            astrSplit = Split(txtFileName.Text, Path.DirectorySeparatorChar)
 
             dsDefault = clsDatabaseFunctions.DefaultGetDataset(gstrSavePath)
             ' Reads the third column of the first default row for gstrSavePath. If no row comes
@@ -104,17 +106,17 @@ Public Class frmAttachmentEdit
                 Directory.CreateDirectory(strFinalDestination)
             End If
 
-            ' The destination path is only built when gContactID is above zero. For 0 or less,
-            ' strFilePath stays Nothing and the copy below fails.
-            If gContactID > 0 Then
+            ' The destination path is built under the contact's number, which stays 0 when no
+            ' contact is chosen, as when the page is opened from the side menu.
+            If gContactID >= 0 Then
                 strFinalDestination = strFinalDestination & "\" & gContactID
 
                 If Not Directory.Exists(strFinalDestination) Then
                     Directory.CreateDirectory(strFinalDestination)
                 End If
 
-                ' The last segment after "\" is kept as the file name. For example,
-                ' "C:\docs\a.pdf" with storage "D:\store" and contact 42 gives
+                ' The last segment after the folder separator is kept as the file name. For
+                ' example, "C:\docs\a.pdf" with storage "D:\store" and contact 42 gives
                 ' "D:\store\42\a.pdf".
                 strFilePath = strFinalDestination & "\" & astrSplit(astrSplit.Length - 1)
             End If
@@ -224,6 +226,7 @@ Public Class frmAttachmentEdit
     ''' <remarks></remarks>
     Private Sub btnAttachmentType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAttachmentType.Click
 
+        gAttachmentTypeID = 0
         Dim frm As New frmAttachmentTypeEdit
         frm.ShowDialog()
 

@@ -27,7 +27,7 @@ Public Class frmAttachmentView
         Select Case e.Item.Text
 
             Case "Insert"
-                gAttachmentTypeID = 0
+                gAttachmentID = 0
                 Dim edit As New frmAttachmentEdit
                 edit.ShowDialog()
 
@@ -38,9 +38,9 @@ Public Class frmAttachmentView
                 Try
                     ' If cell 0 does not convert to Integer, the ID falls back to 0, the same
                     ' value Insert sets.
-                    gAttachmentTypeID = CType(ID, Integer)
+                    gAttachmentID = CType(ID, Integer)
                 Catch ex As Exception
-                    gAttachmentTypeID = 0
+                    gAttachmentID = 0
                 End Try
 
                 Dim edit As New frmAttachmentEdit

@@ -36,9 +36,9 @@ Public Class frmHumidifier
             Dim dsHumidifier As DataSet
 
             dsHumidifier = clsDatabaseFunctions.HumidifierGetDatasetByHumidifierName(Me.txtHumidifier.Text)
-            ' Up to one match is allowed because the record being edited may already carry this
-            ' name.
-            If dsHumidifier.Tables(0).Rows.Count > 1 Then
+            ' The record being edited may already carry this name; a match on any other record is
+            ' refused.
+            If dsHumidifier.Tables(0).Select("HumidifierID <> " & ApplicationVariables.gHumidifierID).Length > 0 Then
                 Return False
             Else
                 Return True

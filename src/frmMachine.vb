@@ -34,9 +34,9 @@ Public Class frmMachine
         Try
             Dim ds As DataSet
             ds = clsDatabaseFunctions.MachineGetDatasetByMachineName(txtMachine.Text)
-            ' One matching row is allowed here, so a machine saved under its unchanged name
-            ' passes; two or more matches are refused.
-            If ds.Tables(0).Rows.Count > 1 Then
+            ' A machine saved under its unchanged name passes; a match on any other machine is
+            ' refused.
+            If ds.Tables(0).Select("MachineID <> " & ApplicationVariables.gMachineID).Length > 0 Then
                 Return False
             Else
                 Return True

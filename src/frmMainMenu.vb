@@ -189,7 +189,8 @@ Public Class frmMainMenu
             clsDatabaseFunctions.DefaultInsert("Document Path", Application.LocalUserAppDataPath)
             ds.Clear()
         End If
-        ' Read again after the possible insert so Rows(0) exists; column 1 holds the stored path.
+        ' Read again after the possible insert so Rows(0) exists; column 1 holds the key, under
+        ' which frmAttachmentEdit looks the stored path up again.
         ds = clsDatabaseFunctions.DefaultGetDataset("Document Path")
         gstrSavePath = CStr(ds.Tables(0).Rows(0).Item(1))
 
@@ -207,6 +208,8 @@ Public Class frmMainMenu
     Private Sub LogoutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogoutToolStripMenuItem.Click
 
         Dim frmLog As New frmLogin
+        ' Closing the sign-in with its title bar sets no result, so the previous one is cleared.
+        gResult = 0
         ' ShowDialog blocks until the login form closes, so gResult is read only after it has been
         ' set.
         frmLog.ShowDialog()
@@ -274,9 +277,9 @@ Public Class frmMainMenu
 
                 frm = New frmCompanyView
 
-                ' MdiParent needs IsMdiContainer, which the designer sets on this form; Parent
-                ' then places the child inside Panel2, beside the menu.
-                frm.MdiParent = Me
+                ' A child that is no longer top-level can be placed inside Panel2, beside the
+                ' menu, by Parent (Mono refuses a Parent for a form that has an MdiParent).
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -291,7 +294,7 @@ Public Class frmMainMenu
 
                 frm = New frmCompanyView
 
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -305,7 +308,7 @@ Public Class frmMainMenu
 
                 frm = New frmCompanyView
 
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -316,7 +319,7 @@ Public Class frmMainMenu
             Case "Company Information"
 
                 frm = New frmCompanyInfoView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -329,7 +332,7 @@ Public Class frmMainMenu
             Case "Configurations"
 
                 frm = New frmConfigurationView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -340,7 +343,7 @@ Public Class frmMainMenu
             Case "Salutation"
 
                 frm = New frmSalutationView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -351,7 +354,7 @@ Public Class frmMainMenu
             Case "Departments"
 
                 frm = New frmDepartmentView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -362,7 +365,7 @@ Public Class frmMainMenu
             Case "Privileges"
 
                 frm = New frmPrivilegeView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -373,7 +376,7 @@ Public Class frmMainMenu
             Case "Address Type"
 
                 frm = New frmAddressTypeView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -384,7 +387,18 @@ Public Class frmMainMenu
             Case "Attachment Type"
 
                 frm = New frmAttachmentTypeView
-                frm.MdiParent = Me
+                frm.TopLevel = False
+                frm.Parent = SplitContainer1.Panel2
+
+                m_ChildFormNumber += 1
+                frm.Text = "Window " & m_ChildFormNumber
+
+                frm.Show()
+
+            Case "Attachment"
+
+                frm = New frmAttachmentView
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -395,7 +409,7 @@ Public Class frmMainMenu
             Case "Company Type"
 
                 frm = New frmCompanyTypeView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -406,7 +420,7 @@ Public Class frmMainMenu
             Case "Users"
 
                 frm = New frmUsersView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -417,7 +431,7 @@ Public Class frmMainMenu
             Case "Defaults"
 
                 frm = New frmDefaultView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -428,7 +442,7 @@ Public Class frmMainMenu
             Case "Patient"
 
                 frm = New frmPatientsView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -439,7 +453,7 @@ Public Class frmMainMenu
             Case "Site"
 
                 frm = New frmSitesView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -450,7 +464,7 @@ Public Class frmMainMenu
             Case "Stage"
 
                 frm = New frmStagesView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -461,7 +475,7 @@ Public Class frmMainMenu
             Case "Outcome"
 
                 frm = New frmOutcomesView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -473,7 +487,7 @@ Public Class frmMainMenu
             Case "Machine"
 
                 frm = New frmMachinesView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -484,7 +498,7 @@ Public Class frmMainMenu
             Case "Humidifier"
 
                 frm = New frmHumidifiersView
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -495,7 +509,7 @@ Public Class frmMainMenu
             Case "Patient Location"
 
                 frm = New frmReportPatientLocation
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -506,7 +520,7 @@ Public Class frmMainMenu
             Case "Stage Location"
 
                 frm = New frmReportStageLocation
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -517,7 +531,7 @@ Public Class frmMainMenu
             Case "Lost Equipment"
 
                 frm = New frmReportLostEquipment
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -529,7 +543,7 @@ Public Class frmMainMenu
             Case "Equipment by Brand"
 
                 frm = New frmReportEquipmentByBrand
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1
@@ -540,7 +554,7 @@ Public Class frmMainMenu
             Case "Overdue Patients"
 
                 frm = New frmReportPatientsOverdue
-                frm.MdiParent = Me
+                frm.TopLevel = False
                 frm.Parent = SplitContainer1.Panel2
 
                 m_ChildFormNumber += 1

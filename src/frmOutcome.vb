@@ -41,9 +41,9 @@ Public Class frmOutcome
         Try
             Dim dstValuesInTableFacility As New DataSet
             dstValuesInTableFacility = OutcomeGetDatasetByOutcomeName(txtOutcome.Text)
-            ' More than one row is rejected because the entry being edited already holds its own
-            ' name, so an unchanged name returns one row.
-            If dstValuesInTableFacility.Tables(0).Rows.Count > 1 Then
+            ' The entry being edited may already hold its own name, so only a match on another
+            ' entry is rejected.
+            If dstValuesInTableFacility.Tables(0).Select("OutcomeID <> " & gOutcomeID).Length > 0 Then
                 Return False
             Else : Return True
             End If

@@ -46,9 +46,9 @@ Public Class frmSite
         Try
             Dim ds As DataSet
             ds = clsDatabaseFunctions.SiteGetDatasetBySiteDescription(txtSite.Text)
-            ' Exactly one match is accepted because the site being edited may already carry this
-            ' name; two or more means another site shares it.
-            If ds.Tables(0).Rows.Count > 1 Then
+            ' A match is accepted only when it is the site being edited, which may already carry
+            ' this name; a match on any other site means another site shares it.
+            If ds.Tables(0).Select("SiteID <> " & gSiteID).Length > 0 Then
                 Return False
             Else
                 Return True

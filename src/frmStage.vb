@@ -36,9 +36,9 @@ Public Class frmStage
         Try
             Dim dsDataSet As DataSet = clsDatabaseFunctions.StageGetDatasetByStageDescription(Me.txtStage.Text)
 
-            ' One match is allowed because the stage being edited can match its own description;
-            ' only more than one row counts as a duplicate.
-            If dsDataSet.Tables(0).Rows.Count > 1 Then
+            ' The stage being edited can match its own description; a match on any other stage
+            ' counts as a duplicate.
+            If dsDataSet.Tables(0).Select("StageID <> " & ApplicationVariables.gStageID).Length > 0 Then
                 Return False
             Else
                 Return True

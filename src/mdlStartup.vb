@@ -1,6 +1,5 @@
 Imports System
 Imports DeKlaritPatientTracking
-Imports My
 
 Friend Module mdlStartUp
 

@@ -31,13 +31,26 @@ Friend Module Ui
         Return If(field Is Nothing, "", CStr(field.GetValue(f)))
     End Function
 
+    Private ReadOnly m_Waiting As New List(Of Timer)
+
+    ''' <summary>
+    ''' Stops waiting for the dialogs and message boxes that did not come.
+    ''' </summary>
+    Public Sub StopWaiting()
+        For Each timer As Timer In m_Waiting
+            timer.Dispose()
+        Next
+        m_Waiting.Clear()
+    End Sub
+
     Private Sub OnForm(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
+        m_Waiting.Add(timer)
         AddHandler timer.Tick,
             Sub()
                 For Each f As Form In Application.OpenForms
                     If f.Visible AndAlso match(f) Then
-                        timer.Stop()
+                        m_Waiting.Remove(timer)
                         timer.Dispose()
                         action(f)
                         Exit For

@@ -1,0 +1,74 @@
+Public Class frmSalutationView
+
+#Region "Procedure"
+
+    Private Sub PopulateDG(ByVal strSalutation As String)
+
+        Dim ds As DataSet = clsDatabaseFunctions.SalutationGetDataset(strSalutation)
+
+        dg.DataSource = ds
+        dg.DataBind()
+
+    End Sub
+
+#End Region
+
+#Region "dg Events"
+
+    Private Sub dg_InitializeLayout(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeLayoutEventArgs) Handles dg.InitializeLayout
+        dg.DisplayLayout.BorderStyle = Infragistics.Win.UIElementBorderStyle.Rounded1Etched
+        ' Column 0 holds the ID that Update reads.
+        dg.DisplayLayout.Bands(0).Columns(0).Hidden = True
+    End Sub
+
+#End Region
+
+#Region "Form Events"
+
+    Private Sub frmSalutationView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        PopulateDG("")
+
+    End Sub
+
+#End Region
+
+#Region "Control Events"
+
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
+
+        PopulateDG(txtSalutation.Text)
+
+    End Sub
+
+    Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
+
+        ' Dispatch matches the item's Text, not its Key.
+        Select Case e.Item.Text
+            Case "Insert"
+                gSalutationID = 0
+                Dim frmEdit As New frmSalutationEdit
+                frmEdit.ShowDialog()
+
+            Case "Update"
+                If dg.ActiveRow IsNot Nothing Then
+                    Try
+                        gSalutationID = CInt(dg.ActiveRow.Cells(0).Value)
+                    Catch ex As Exception
+                        gSalutationID = 0
+                    End Try
+                    Dim frmEdit As New frmSalutationEdit
+                    frmEdit.ShowDialog()
+                End If
+
+            Case Else
+
+        End Select
+
+        PopulateDG(txtSalutation.Text)
+
+    End Sub
+
+#End Region
+
+End Class
