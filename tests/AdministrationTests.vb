@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 Imports clsDatabaseFunctions
 
 ''' <summary>
@@ -37,7 +35,7 @@ Public Class AdministrationTests
 
         Assert.Equal("first", loadedPassword)
         Assert.Equal(1, Count(UsersGetDataset(name, "General User", True)))
-        Assert.True(SignIn(name, "second"))
+        Assert.Empty(SignIn(name, "second"))
     End Sub
 
     <Fact>
@@ -132,7 +130,7 @@ Public Class AdministrationTests
         OnPage(Of frmUsersView)("Users",
             Sub(page)
                 UsersInsert(name, "secret", True, CInt(One(PrivilegeGetDataset("Administrator"))("PrivilegeID")))
-                signedInBefore = SignIn(name, "secret")
+                signedInBefore = SignIn(name, "secret").Count = 0
                 page.txtUserName.Text = name
                 page.btnSearch.PerformClick()
                 ClickRow(page.dg, name)
@@ -141,7 +139,7 @@ Public Class AdministrationTests
             End Sub)
 
         Assert.True(signedInBefore)
-        Assert.False(SignIn(name, "secret"))
+        Assert.Equal({"Error Incorrect Logon"}, SignIn(name, "secret"))
     End Sub
 
     <Fact>
@@ -169,77 +167,5 @@ Public Class AdministrationTests
         Assert.Equal(1, Count(found))
         Assert.Equal({"new", "pc2"}, {CStr(One(found)("ConfigurationValue")), CStr(One(found)("ConfigurationPC"))})
     End Sub
-
-    ''' <summary>
-    ''' Shows the main window, opens the page that ShowPage makes for key, runs work on it and
-    ''' closes the window; a failure in work is thrown here.
-    ''' </summary>
-    Private Shared Sub OnPage(Of T As Form)(ByVal key As String, ByVal work As Action(Of T))
-        Dim failure As ExceptionDispatchInfo = Nothing
-        Ui.OnDialog(Of frmMainMenu)(
-            Sub(menu)
-                Try
-                    menu.ShowPage(key)
-                    work(menu.SplitContainer1.Panel2.Controls.OfType(Of T)().Single())
-                Catch ex As Exception
-                    failure = ExceptionDispatchInfo.Capture(ex)
-                Finally
-                    menu.Close()
-                End Try
-            End Sub)
-        Using menu As New frmMainMenu
-            menu.ShowDialog()
-        End Using
-        If failure IsNot Nothing Then failure.Throw()
-    End Sub
-
-    ''' <summary>Clicks the page's explorer-bar item with this caption.</summary>
-    Private Shared Sub ClickItem(ByVal page As Form, ByVal caption As String)
-        Dim bar As Control = page.Controls.Find("UltraExplorerBar1", True).Single()
-        bar.Controls.OfType(Of Button)().Single(Function(b) b.Text = caption).PerformClick()
-    End Sub
-
-    ''' <summary>Clicks the grid row whose first shown column holds text, making it the active row.</summary>
-    Private Shared Sub ClickRow(ByVal grid As DataGridView, ByVal text As String)
-        Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = text)
-        grid.CurrentCell = row.Cells(1)
-        Dim mouseDown As MethodInfo = GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        mouseDown.Invoke(grid, New Object() {New DataGridViewCellMouseEventArgs(1, row.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
-    End Sub
-
-    ''' <summary>Types text into a dialog's box and saves.</summary>
-    Private Shared Sub SaveText(ByVal box As TextBox, ByVal text As String, ByVal save As Button)
-        box.Text = text
-        save.PerformClick()
-    End Sub
-
-    ''' <summary>Signs in through frmLogin, and tells whether it let the user in.</summary>
-    Private Shared Function SignIn(ByVal name As String, ByVal password As String) As Boolean
-        gResult = 0
-        ' A refused sign-in shows a message box and leaves the form open. The watch has that box
-        ' answered and stops when the click is over, so nothing is left waiting for a box.
-        Dim watch As New Timer With {.Interval = 50}
-        AddHandler watch.Tick,
-            Sub()
-                If Application.OpenForms.Cast(Of Form)().Any(Function(f) f.Visible AndAlso f.GetType().Name = "MessageBoxForm") Then
-                    watch.Stop()
-                    Ui.OnMessageBox("OK")
-                End If
-            End Sub
-        Ui.OnDialog(Of frmLogin)(
-            Sub(f)
-                f.txtUsername.Text = name
-                f.txtPassword.Text = password
-                watch.Start()
-                f.OK.PerformClick()
-                watch.Stop()
-                If gResult <> 1 Then f.Close()
-            End Sub)
-        Using login As New frmLogin
-            login.ShowDialog()
-        End Using
-        watch.Dispose()
-        Return gResult = 1
-    End Function
 
 End Class

@@ -1,5 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 Imports clsDatabaseFunctions
 
 ''' <summary>
@@ -87,49 +85,5 @@ Public Class ContactsTests
         page.btnSearch.PerformClick()
         Return page.dg.Rows.Count
     End Function
-
-    ''' <summary>
-    ''' Shows the main window, opens the page that ShowPage makes for key, runs work on it and
-    ''' closes the window; a failure in work is thrown here.
-    ''' </summary>
-    Private Shared Sub OnPage(Of T As Form)(ByVal key As String, ByVal work As Action(Of T))
-        Dim failure As ExceptionDispatchInfo = Nothing
-        Ui.OnDialog(Of frmMainMenu)(
-            Sub(menu)
-                Try
-                    menu.ShowPage(key)
-                    work(menu.SplitContainer1.Panel2.Controls.OfType(Of T)().Single())
-                Catch ex As Exception
-                    failure = ExceptionDispatchInfo.Capture(ex)
-                Finally
-                    menu.Close()
-                End Try
-            End Sub)
-        Using menu As New frmMainMenu
-            menu.ShowDialog()
-        End Using
-        If failure IsNot Nothing Then failure.Throw()
-    End Sub
-
-    ''' <summary>Clicks the page's explorer-bar item with this caption.</summary>
-    Private Shared Sub ClickItem(ByVal page As Form, ByVal caption As String)
-        Dim bar As Control = page.Controls.Find("UltraExplorerBar1", True).Single()
-        bar.Controls.OfType(Of Button)().Single(Function(b) b.Text = caption).PerformClick()
-    End Sub
-
-    ''' <summary>Clicks the grid row whose first shown column (the code) holds text, making it the
-    ''' active row.</summary>
-    Private Shared Sub ClickRow(ByVal grid As DataGridView, ByVal text As String)
-        Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) CStr(r.Cells(1).Value) = text)
-        grid.CurrentCell = row.Cells(1)
-        Dim mouseDown As MethodInfo = GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        mouseDown.Invoke(grid, New Object() {New DataGridViewCellMouseEventArgs(1, row.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
-    End Sub
-
-    ''' <summary>Types text into a dialog's box and saves.</summary>
-    Private Shared Sub SaveText(ByVal box As TextBox, ByVal text As String, ByVal save As Button)
-        box.Text = text
-        save.PerformClick()
-    End Sub
 
 End Class

@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Reflection
-Imports System.Runtime.ExceptionServices
 
 ''' <summary>
 ''' The maintenance and defaults pages that frmMainMenu.ShowPage opens, their edit dialogs, and
@@ -268,58 +266,5 @@ Public Class MaintenanceTests
         Return clsDatabaseFunctions.AttachmentGetDataset(contact).Tables(0).Rows.Cast(Of DataRow)() _
             .Single(Function(r) CStr(r("AttachmentFileName")).EndsWith(Path.GetFileName(source)))
     End Function
-
-    ''' <summary>
-    ''' Shows the main window, opens the page that ShowPage makes for key, runs work on it and
-    ''' closes the window; a failure in work is thrown here.
-    ''' </summary>
-    Private Shared Sub OnPage(Of T As Form)(ByVal key As String, ByVal work As Action(Of T))
-        Dim failure As ExceptionDispatchInfo = Nothing
-        Ui.OnDialog(Of frmMainMenu)(
-            Sub(menu)
-                Try
-                    menu.ShowPage(key)
-                    work(menu.SplitContainer1.Panel2.Controls.OfType(Of T)().Single())
-                Catch ex As Exception
-                    failure = ExceptionDispatchInfo.Capture(ex)
-                Finally
-                    menu.Close()
-                End Try
-            End Sub)
-        Using menu As New frmMainMenu
-            menu.ShowDialog()
-        End Using
-        If failure IsNot Nothing Then failure.Throw()
-    End Sub
-
-    ''' <summary>Clicks the page's explorer-bar item with this caption.</summary>
-    Private Shared Sub ClickItem(ByVal page As Form, ByVal caption As String)
-        Dim bar As Control = page.Controls.Find("UltraExplorerBar1", True).Single()
-        bar.Controls.OfType(Of Button)().Single(Function(b) b.Text = caption).PerformClick()
-    End Sub
-
-    ''' <summary>Clicks the grid row whose column holds text, making it the active row.</summary>
-    Private Shared Function ClickRow(ByVal grid As DataGridView, ByVal text As String, Optional ByVal column As Integer = 1) As DataGridViewRow
-        Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) Convert.ToString(r.Cells(column).Value).EndsWith(text))
-        grid.CurrentCell = row.Cells(column)
-        Dim mouseDown As MethodInfo = GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        mouseDown.Invoke(grid, New Object() {New DataGridViewCellMouseEventArgs(column, row.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
-        Return row
-    End Function
-
-    ''' <summary>Double-clicks the grid row whose first shown column holds text, and lets the
-    ''' grid raise DoubleClickRow.</summary>
-    Private Shared Sub DoubleClickRow(ByVal grid As DataGridView, ByVal text As String)
-        Dim row As DataGridViewRow = ClickRow(grid, text)
-        Dim doubleClick As MethodInfo = GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        doubleClick.Invoke(grid, New Object() {New DataGridViewCellEventArgs(1, row.Index)})
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Types text into a dialog's box and saves.</summary>
-    Private Shared Sub SaveText(ByVal box As TextBox, ByVal text As String, ByVal save As Button)
-        box.Text = text
-        save.PerformClick()
-    End Sub
 
 End Class

@@ -6,30 +6,6 @@ Imports clsDatabaseFunctions
 ''' </summary>
 Public Class StartTests
 
-    ''' <summary>
-    ''' Signs in through frmLogin as a user works it, answering its message boxes; returns the texts
-    ''' of the messages shown, in order.
-    ''' </summary>
-    Friend Shared Function SignIn(ByVal name As String, ByVal ParamArray passwords() As String) As List(Of String)
-        Dim messages As New List(Of String)
-        gResult = 0
-        Ui.OnDialog(Of frmLogin)(
-            Sub(f)
-                f.txtUsername.Text = name
-                For Each password As String In passwords
-                    f.txtPassword.Text = password
-                    Ui.OnMessageBox("OK", AddressOf messages.Add)
-                    f.OK.PerformClick()
-                    If Not f.Visible Then Exit For
-                Next
-                If f.Visible Then f.Cancel.PerformClick()
-            End Sub)
-        Dim login As New frmLogin
-        login.ShowDialog()
-        Ui.StopWaiting()
-        Return messages
-    End Function
-
     <Fact>
     Public Sub SignInTakesTheActiveUserWithThatPasswordOnly()
         Dim name As String = U("User")

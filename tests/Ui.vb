@@ -1,8 +1,88 @@
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+
 ''' <summary>
 ''' Drives the program's screens in tests: answers a modal dialog, or a message box, that the code
 ''' under test opens.
 ''' </summary>
 Friend Module Ui
+
+    ''' <summary>
+    ''' Signs in through frmLogin as a user works it, answering its message boxes; returns the texts
+    ''' of the messages shown, in order.
+    ''' </summary>
+    Public Function SignIn(ByVal name As String, ByVal ParamArray passwords() As String) As List(Of String)
+        Dim messages As New List(Of String)
+        gResult = 0
+        Ui.OnDialog(Of frmLogin)(
+            Sub(f)
+                f.txtUsername.Text = name
+                For Each password As String In passwords
+                    f.txtPassword.Text = password
+                    Ui.OnMessageBox("OK", AddressOf messages.Add)
+                    f.OK.PerformClick()
+                    If Not f.Visible Then Exit For
+                Next
+                If f.Visible Then f.Cancel.PerformClick()
+            End Sub)
+        Dim login As New frmLogin
+        login.ShowDialog()
+        Ui.StopWaiting()
+        Return messages
+    End Function
+
+    ''' <summary>
+    ''' Shows the main window, opens the page that ShowPage makes for key, runs work on it and
+    ''' closes the window; a failure in work is thrown here.
+    ''' </summary>
+    Public Sub OnPage(Of T As Form)(ByVal key As String, ByVal work As Action(Of T))
+        Dim failure As ExceptionDispatchInfo = Nothing
+        Ui.OnDialog(Of frmMainMenu)(
+            Sub(menu)
+                Try
+                    menu.ShowPage(key)
+                    work(menu.SplitContainer1.Panel2.Controls.OfType(Of T)().Single())
+                Catch ex As Exception
+                    failure = ExceptionDispatchInfo.Capture(ex)
+                Finally
+                    menu.Close()
+                End Try
+            End Sub)
+        Using menu As New frmMainMenu
+            menu.ShowDialog()
+        End Using
+        If failure IsNot Nothing Then failure.Throw()
+    End Sub
+
+    ''' <summary>Clicks the page's explorer-bar item with this caption.</summary>
+    Public Sub ClickItem(ByVal page As Form, ByVal caption As String)
+        Dim bar As Control = page.Controls.Find("UltraExplorerBar1", True).Single()
+        bar.Controls.OfType(Of Button)().Single(Function(b) b.Text = caption).PerformClick()
+    End Sub
+
+    ''' <summary>Clicks the grid row whose column holds text, making it the active row.</summary>
+    Public Function ClickRow(ByVal grid As DataGridView, ByVal text As String, Optional ByVal column As Integer = 1) As DataGridViewRow
+        Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) Convert.ToString(r.Cells(column).Value).EndsWith(text))
+        grid.CurrentCell = row.Cells(column)
+        Dim mouseDown As MethodInfo = GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
+        mouseDown.Invoke(grid, New Object() {New DataGridViewCellMouseEventArgs(column, row.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+        Return row
+    End Function
+
+    ''' <summary>Double-clicks the grid row whose first shown column holds text, and lets the
+    ''' grid raise DoubleClickRow.</summary>
+    Public Sub DoubleClickRow(ByVal grid As DataGridView, ByVal text As String)
+        Dim row As DataGridViewRow = ClickRow(grid, text)
+        Dim doubleClick As MethodInfo = GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        doubleClick.Invoke(grid, New Object() {New DataGridViewCellEventArgs(1, row.Index)})
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Types text into a dialog's box and saves.</summary>
+    Public Sub SaveText(ByVal box As TextBox, ByVal text As String, ByVal save As Button)
+        box.Text = text
+        save.PerformClick()
+    End Sub
 
     ''' <summary>
     ''' Runs action on the first shown form of type T, from within the modal loop of the ShowDialog
