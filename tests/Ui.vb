@@ -56,7 +56,7 @@ Friend Module Ui
 
     ''' <summary>Clicks the page's explorer-bar item with this caption.</summary>
     Public Sub ClickItem(ByVal page As Form, ByVal caption As String)
-        Dim bar As Control = page.Controls.Find("UltraExplorerBar1", True).Single()
+        Dim bar As Control = page.Controls.Find("UltraExplorerBar1", True).Concat(page.Controls.Find("uxbCommands", True)).Single()
         bar.Controls.OfType(Of Button)().Single(Function(b) b.Text = caption).PerformClick()
     End Sub
 
@@ -123,7 +123,10 @@ Friend Module Ui
         m_Waiting.Clear()
     End Sub
 
-    Private Sub OnForm(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
+    ''' <summary>
+    ''' Runs action on the first shown form that match accepts, from within a modal loop.
+    ''' </summary>
+    Public Sub OnForm(ByVal match As Func(Of Form, Boolean), ByVal action As Action(Of Form))
         Dim timer As New Timer With {.Interval = 50}
         m_Waiting.Add(timer)
         AddHandler timer.Tick,
