@@ -3,8 +3,8 @@ Public Class frmPatientEdit
     ''' These hold the newest stage found by SetPatientCurrentStageDetails. They keep their previous
     ''' values when the patient has no stages.
     ''' </summary>
-    Dim CurrentStageDescription As String
-    Dim CurrentStageOutcome As String
+    Dim CurrentStageDescription As String = ""
+    Dim CurrentStageOutcome As String = ""
 
     Private Sub frmPatientEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Sites must be bound before PopulateForm sets cmbSite.Value from SiteID, or the value has
