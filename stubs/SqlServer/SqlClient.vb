@@ -84,10 +84,6 @@ Namespace System.Data.SqlClient
             Return Inner.ExecuteNonQuery()
         End Function
 
-        Public Function ExecuteScalar() As Object
-            Return Inner.ExecuteScalar()
-        End Function
-
         Public Sub Dispose() Implements IDisposable.Dispose
             Inner.Dispose()
         End Sub
