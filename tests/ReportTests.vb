@@ -1,6 +1,9 @@
+Imports System.Globalization
 Imports System.IO
 Imports System.Reflection
 Imports clsDatabaseFunctions
+Imports NPOI.HSSF.UserModel
+Imports NPOI.SS.UserModel
 
 ''' <summary>
 ''' The five report pages of the side menu, opened by frmMainMenu.ShowPage: each lists its rows,
@@ -25,7 +28,7 @@ Public Class ReportTests
                 page.cmbSite.Text = site
                 page.btnApplyFilter.PerformClick()
                 Assert.Equal({recent, old}, Shown(page.dgDisplay))
-                Assert.Contains(site, Export(page, page.sfdExport))
+                Export(page, page.sfdExport)
             End Sub)
     End Sub
 
@@ -43,7 +46,16 @@ Public Class ReportTests
                 page.btnApplyFilter.PerformClick()
                 Assert.Equal({inRange}, Shown(page.dgDisplay))
                 Assert.Equal("Stage", DirectCast(page.dgDisplay, DataGridView).Rows(0).Cells("PatientCurrentStage").Value)
-                Assert.Contains(site, Export(page, page.sfdExport))
+                Export(page, page.sfdExport)
+
+                ' An empty grid is not exported: a message, and no save dialog.
+                Dim messages As New List(Of String)
+                page.cmbSite.Text = U("Nowhere")
+                page.btnApplyFilter.PerformClick()
+                Ui.OnMessageBox("OK", AddressOf messages.Add)
+                Ui.ClickItem(page, "Export")
+                Ui.StopWaiting()
+                Assert.Equal({"There are no records to export."}, messages)
             End Sub)
     End Sub
 
@@ -56,7 +68,7 @@ Public Class ReportTests
             Sub(page)
                 Assert.Contains(lost, Shown(page.dgDisplay))
                 Assert.DoesNotContain(onLoan, Shown(page.dgDisplay))
-                Assert.Contains(CStr(One(MachineGetDatasetByMachineID(machine))("MachineName")), Export(page, page.sfdExport))
+                Export(page, page.sfdExport)
             End Sub)
     End Sub
 
@@ -71,7 +83,7 @@ Public Class ReportTests
                     Function(r) CLng(r.Cells("MachineID").Value), Function(r) CLng(r.Cells("Count").Value))
                 Assert.Equal(2L, counts(used))
                 Assert.Equal(0L, counts(unused))
-                Assert.Contains(CStr(One(MachineGetDatasetByMachineID(unused))("MachineName")), Export(page, page.sfdExport))
+                Export(page, page.sfdExport)
             End Sub)
     End Sub
 
@@ -91,7 +103,7 @@ Public Class ReportTests
                 page.cmbSite.Text = site
                 page.btnApplyFilter.PerformClick()
                 Assert.Equal({late}, Shown(page.dgDisplay))
-                Assert.Contains(site, Export(page, page.sfdExport))
+                Export(page, page.sfdExport)
             End Sub)
     End Sub
 
@@ -122,9 +134,10 @@ Public Class ReportTests
     ''' <summary>
     ''' Clicks the page's Export item and, in the save dialog it opens (under Mono a form of the
     ''' FileDialog), types a new file name and saves. Checks that the dialog started in the
-    ''' "Document Path" folder and that no message came; returns the file's bytes as text.
+    ''' "Document Path" folder, that no message came, and that the file's sheet holds the captions
+    ''' of the grid's visible columns and then each of its rows.
     ''' </summary>
-    Private Function Export(ByVal page As Form, ByVal dialog As SaveFileDialog) As String
+    Private Sub Export(ByVal page As Form, ByVal dialog As SaveFileDialog)
         Dim fileName As String = Path.Combine(Path.GetTempPath(), U("report") & ".xls")
         Dim messages As New List(Of String)
         Ui.OnForm(Function(f) f.GetType().Name = "DialogForm",
@@ -139,11 +152,45 @@ Public Class ReportTests
 
         Assert.Empty(messages)
         Assert.Equal(CStr(One(DefaultGetDataset("Document Path"))("DefaultValue")), dialog.InitialDirectory)
+        Dim grid As DataGridView = page.Controls.Find("dgDisplay", True).OfType(Of DataGridView)().Single()
+        Dim columns As List(Of DataGridViewColumn) = grid.Columns.Cast(Of DataGridViewColumn)().Where(Function(c) c.Visible).ToList()
+        Dim expected As New List(Of String()) From {columns.Select(Function(c) c.HeaderText).ToArray()}
+        expected.AddRange(From r As DataGridViewRow In grid.Rows Select columns.Select(Function(c) Text(r.Cells(c.Index).Value)).ToArray())
         Try
-            Return File.ReadAllText(fileName, Text.Encoding.GetEncoding(28591))
+            Dim sheet As ISheet
+            Using stream As FileStream = File.OpenRead(fileName)
+                sheet = New HSSFWorkbook(stream).GetSheetAt(0)
+            End Using
+            Dim written = From i In Enumerable.Range(0, sheet.LastRowNum + 1) Let row = sheet.GetRow(i)
+                          Select columns.Select(Function(c, j) Text(Value(row.GetCell(j)))).ToArray()
+            Assert.Equal(expected, written.ToList())
         Finally
             File.Delete(fileName)
         End Try
+    End Sub
+
+    ''' <summary>What a cell of the sheet holds: a date, number, Boolean or text; DBNull if blank.</summary>
+    Private Function Value(ByVal cell As ICell) As Object
+        If cell Is Nothing Then Return DBNull.Value
+        Select Case cell.CellType
+            Case CellType.Numeric
+                If DateUtil.IsCellDateFormatted(cell) Then Return cell.DateCellValue
+                Return cell.NumericCellValue
+            Case CellType.Boolean
+                Return cell.BooleanCellValue
+            Case CellType.Blank
+                Return DBNull.Value
+        End Select
+        Return cell.StringCellValue
+    End Function
+
+    ''' <summary>A value as text to compare by, numbers as Doubles.</summary>
+    Private Function Text(ByVal value As Object) As String
+        Select Case Convert.GetTypeCode(value)
+            Case TypeCode.SByte To TypeCode.Decimal
+                Return Convert.ToDouble(value).ToString(CultureInfo.InvariantCulture)
+        End Select
+        Return Convert.ToString(value)
     End Function
 
 End Class

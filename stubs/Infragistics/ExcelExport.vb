@@ -17,8 +17,8 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
 
         ''' <summary>
         ''' Writes one sheet: a header row of the captions of the columns that are not hidden, then
-        ''' one row per bound row of the grid. Dates, numbers and Booleans keep their type, DBNull
-        ''' leaves the cell blank and anything else is written as text.
+        ''' one row per bound row of the grid. Dates from 1900 on, numbers and Booleans keep their
+        ''' type, DBNull leaves the cell blank and anything else is written as text.
         ''' </summary>
         Public Function Export(grid As UltraGrid, fileName As String) As Global.Infragistics.Excel.Workbook
             Dim columns As New List(Of UltraGridColumn)
@@ -48,8 +48,13 @@ Namespace Infragistics.Win.UltraWinGrid.ExcelExport
                     Select Case Type.GetTypeCode(value.GetType())
                         Case TypeCode.DateTime
                             Dim day As Date = DirectCast(value, Date)
-                            cell.SetCellValue(day)
-                            cell.CellStyle = If(day.TimeOfDay = TimeSpan.Zero, dateStyle, dateTimeStyle)
+                            If day.Year < 1900 Then
+                                ' A sheet holds no date before 1900, so such a date is written as text.
+                                cell.SetCellValue(Convert.ToString(day, CultureInfo.CurrentCulture))
+                            Else
+                                cell.SetCellValue(day)
+                                cell.CellStyle = If(day.TimeOfDay = TimeSpan.Zero, dateStyle, dateTimeStyle)
+                            End If
                         Case TypeCode.Boolean
                             cell.SetCellValue(DirectCast(value, Boolean))
                         Case TypeCode.SByte To TypeCode.Decimal
