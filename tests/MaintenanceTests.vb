@@ -182,6 +182,24 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
+    Public Sub Rule_UpdateOnAFreshlyLoadedPage_OpensItsFirstRow()
+        Assert.True(clsDatabaseFunctions.StageInsert(Tag & "stage", True))
+        Dim first As Object = Nothing, loaded As String = Nothing
+        OnPage(Of frmStagesView)("Stage",
+            Sub(page)
+                first = CType(CType(page.dg, DataGridView).Rows(0).DataBoundItem, DataRowView)("StageDescription")
+                Ui.OnDialog(Of frmStage)(
+                    Sub(f)
+                        loaded = f.txtStage.Text
+                        f.btnExit.PerformClick()
+                    End Sub)
+                ClickItem(page, "Update")
+            End Sub)
+
+        Assert.Equal(first, loaded)
+    End Sub
+
+    <Fact>
     Public Sub Rule_SiteNames_AreRefusedOnInsertAndOnUpdate_WhenAnotherSiteHasThem()
         Dim seen As New List(Of String)
         clsDatabaseFunctions.SiteInsert(Tag & "a", True)

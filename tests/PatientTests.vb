@@ -67,21 +67,22 @@ Public Class PatientTests
 
         OnPage(Of frmPatientsView)("Patient",
             Sub(page)
-                Ui.OnMessageBox("OK", AddressOf seen.Add)
-                ClickItem(page, "Update")
-                file = CStr(One(DefaultGetDataset("Document Path"))("DefaultValue")) & "\PatientsList.xls"
-                IO.File.Delete(file)
-                page.cmbSite.Text = site
+                page.txtFirstName.Text = U("Nobody")
                 page.btnSearch.PerformClick()
                 Ui.OnMessageBox("OK", AddressOf seen.Add)
+                ClickItem(page, "Update")
+                Ui.OnMessageBox("OK", AddressOf seen.Add)
                 ClickItem(page, "Export")
-                page.txtFirstName.Text = U("Nobody")
+                file = CStr(One(DefaultGetDataset("Document Path"))("DefaultValue")) & "\PatientsList.xls"
+                IO.File.Delete(file)
+                page.txtFirstName.Text = ""
+                page.cmbSite.Text = site
                 page.btnSearch.PerformClick()
                 Ui.OnMessageBox("OK", AddressOf seen.Add)
                 ClickItem(page, "Export")
             End Sub)
 
-        Assert.Equal({"There is no record.", "Export successful!!", "There is no record to export."}, seen)
+        Assert.Equal({"There is no record.", "There is no record to export.", "Export successful!!"}, seen)
         Assert.True(IO.File.Exists(file))
     End Sub
 
@@ -293,6 +294,38 @@ Public Class PatientTests
         Dim visits As DataRowCollection = PatientTherapyInfoGetDatasetByPatientID(id).Tables(0).Rows
         Assert.Equal(2, visits.Count)
         Assert.Equal(New Object() {addedID, "Pillows 2", machine, humidifierID}, {visits(1)("PatientTherapyInfoID"), visits(1)("PatientTherapyMask"), visits(1)("MachineID"), visits(1)("HumidifierID")})
+    End Sub
+
+    <Fact>
+    Public Sub Rule_TrialVisits_AnExistingVisitEditedInItsCell_IsStoredWhenTheUserLeavesTheRow()
+        Dim id As Long = NewPatient(), machine As Long = NewMachine()
+        Assert.True(Visit(id, machine, Today) And Visit(id, machine, Today))
+        Dim visits As DataRowCollection = Nothing
+
+        OnPage(Of frmPatientsView)("Patient",
+            Sub(page)
+                ClickRow(page.dg, Search(page, id))
+                Ui.OnDialog(Of frmPatientEdit)(
+                    Sub(f)
+                        Ui.OnDialog(Of frmCPAPTrial)(
+                            Sub(t)
+                                ' Typed into the second visit's cell as a user does, then the user moves to the add-row.
+                                Dim grid As DataGridView = t.dg
+                                grid.CurrentCell = grid.Rows(1).Cells("PatientTherapyMask")
+                                grid.BeginEdit(True)
+                                grid.EditingControl.Text = "Nasal pillows"
+                                grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("PatientTherapyMask")
+                                Application.DoEvents()
+                                visits = PatientTherapyInfoGetDatasetByPatientID(id).Tables(0).Rows
+                                t.Close()
+                            End Sub)
+                        f.btnTrial.PerformClick()
+                        f.btnExit.PerformClick()
+                    End Sub)
+                ClickItem(page, "Update")
+            End Sub)
+
+        Assert.Equal(New Object() {"Full face", "Nasal pillows"}, {visits(0)("PatientTherapyMask"), visits(1)("PatientTherapyMask")})
     End Sub
 
     <Fact>

@@ -14,7 +14,6 @@ Namespace Infragistics.Win.UltraWinGrid
         Private mView As DataView
         Private mTable As DataTable
         Private mBinding As Boolean
-        Private mPicked As Boolean
         Private mEnding As Boolean
         Private mUnchangedRow As DataRow
 
@@ -38,11 +37,11 @@ Namespace Infragistics.Win.UltraWinGrid
         Public Property RowUpdateCancelAction As RowUpdateCancelAction
         Public Shadows ReadOnly Property Rows As UltraGridRowsCollection
 
-        ''' <summary>The row the user has picked; Nothing after a bind until a row is clicked or
-        ''' reached with the keyboard, and Nothing on the add-row.</summary>
+        ''' <summary>The current row: the first row after a bind, then the one the user moves to;
+        ''' Nothing when there are no rows or the add-row is current.</summary>
         Public ReadOnly Property ActiveRow As UltraGridRow
             Get
-                If Not mPicked OrElse CurrentRow Is Nothing Then Return Nothing
+                If CurrentRow Is Nothing Then Return Nothing
                 Dim item As DataRowView = TryCast(CurrentRow.DataBoundItem, DataRowView)
                 If item Is Nothing OrElse item.IsNew Then Return Nothing
                 Return New UltraGridRow(Me, item.Row)
@@ -61,7 +60,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 End If
                 mView = ToView(DataSource)
                 mTable = If(mView Is Nothing, Nothing, mView.Table)
-                mPicked = False
                 DisplayLayout.Bands(0).Columns.Load(mTable)
                 If mView Is Nothing Then Return
                 Try
@@ -107,12 +105,31 @@ Namespace Infragistics.Win.UltraWinGrid
             MyBase.DataSource = mView
             AddHandler mTable.RowChanging, AddressOf TableRowChanging
             AddHandler mTable.RowChanged, AddressOf TableRowChanged
-            CurrentCell = Nothing
+            ActivateFirstRow()
+        End Sub
+
+        ' After a load the first row is current. Mono's grid binds again, and clears its current
+        ' cell, when its handle is made and when its binding context changes.
+        Private Sub ActivateFirstRow()
+            Dim first As DataGridViewColumn = MyBase.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            If first Is Nothing OrElse MyBase.Rows.Count = 0 OrElse MyBase.Rows(0).IsNewRow Then Return
+            CurrentCell = MyBase.Rows(0).Cells(first.Index)
+        End Sub
+
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            ActivateFirstRow()
+        End Sub
+
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+            MyBase.OnBindingContextChanged(e)
+            ActivateFirstRow()
         End Sub
 
         ' Moving off a changed row raises BeforeRowUpdate first; cancelling keeps the user in the
-        ' row with the typed data. The row is committed by the move itself. Moves asked for while
-        ' the open cell edit is being ended here are refused.
+        ' row with the typed data. Otherwise an existing row's edit is ended here, and a new row
+        ' is committed by the move itself. Moves asked for while the open cell edit is being
+        ' ended here are refused.
         Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer,
                 setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
             If Not mBinding AndAlso CurrentCell IsNot Nothing AndAlso rowIndex <> CurrentCell.RowIndex Then
@@ -130,6 +147,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     Dim args As New CancelableRowEventArgs(New UltraGridRow(Me, item.Row))
                     RaiseEvent BeforeRowUpdate(Me, args)
                     If args.Cancel Then Return False
+                    If Not item.IsNew Then item.EndEdit()
                 End If
             End If
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
@@ -203,7 +221,6 @@ Namespace Infragistics.Win.UltraWinGrid
             If e.RowIndex < 0 OrElse e.RowIndex >= MyBase.Rows.Count Then Return
             Dim item As DataRowView = TryCast(MyBase.Rows(e.RowIndex).DataBoundItem, DataRowView)
             If item Is Nothing OrElse item.IsNew Then Return
-            mPicked = True
             Dim args As New DoubleClickRowEventArgs(New UltraGridRow(Me, item.Row))
             BeginInvoke(New Action(Of DoubleClickRowEventArgs)(AddressOf RaiseDoubleClickRow), args)
         End Sub
@@ -212,19 +229,8 @@ Namespace Infragistics.Win.UltraWinGrid
             RaiseEvent DoubleClickRow(Me, args)
         End Sub
 
-        Protected Overrides Sub OnCellMouseDown(e As DataGridViewCellMouseEventArgs)
-            If e.RowIndex >= 0 Then mPicked = True
-            MyBase.OnCellMouseDown(e)
-        End Sub
-
-        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            mPicked = True
-            MyBase.OnKeyDown(e)
-        End Sub
-
         ''' <summary>Makes the cell current once the grid is done with what it is doing.</summary>
         Friend Sub ActivateCell(row As DataRow, key As String)
-            mPicked = True
             If IsHandleCreated Then BeginInvoke(New Action(Of DataRow, String)(AddressOf SetCurrentCell), row, key)
         End Sub
 
