@@ -1102,6 +1102,7 @@ Public Class clsDatabaseFunctions
             odtLocal.xContacts(0).ContactNote = strNote
             odtLocal.xContacts(0).ContactIsActive = blnIsActive
             odtLocal.xContacts(0).SalutationID = intSaluteID
+            odtLocal.xContacts(0).CompanyID = intCoID
             odtLocal.xContacts(0).DepartmentID = intDepartmentID
             ' The picture is overwritten on every call. Pass the stored bytes back to keep the
             ' current picture. To change only the picture, use ContactUpdatePicture.

@@ -2,6 +2,11 @@ Imports System.IO
 
 Public Class frmAttachmentEdit
 
+    ''' <summary>
+    ''' The file name loaded for an existing attachment; that file is already stored.
+    ''' </summary>
+    Dim strStoredFileName As String
+
 #Region " Private Function declaration "
 
     ''' <summary>
@@ -73,6 +78,7 @@ Public Class frmAttachmentEdit
 
             If dsAttachment.Tables(0).Rows.Count > 0 Then
                 Me.txtFileName.Text = dsAttachment.Tables(0).Rows(0).Item("AttachmentFileName")
+                strStoredFileName = Me.txtFileName.Text
                 Me.cmdType.Value = dsAttachment.Tables(0).Rows(0).Item("AttachmentTypeID")
             End If
 
@@ -93,6 +99,9 @@ Public Class frmAttachmentEdit
         Dim dsDefault As DataSet
         Dim strFilePath As String
         Dim strFinalDestination As String
+
+        ' An unchanged file name is kept as it is: its file is stored already.
+        If txtFileName.Text = strStoredFileName Then Return strStoredFileName
 
         Try
             astrSplit = Split(txtFileName.Text, Path.DirectorySeparatorChar)

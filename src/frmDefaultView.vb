@@ -2,7 +2,7 @@ Public Class frmDefaultView
 
     Private Sub PopulateDG(ByVal strKey As String)
         Dim ds As DataSet
-        ds = clsDatabaseFunctions.DefaultGetDataset("")
+        ds = clsDatabaseFunctions.DefaultGetDataset(strKey)
         dg.DataSource = ds
         dg.DataBind()
     End Sub
@@ -60,6 +60,10 @@ Public Class frmDefaultView
         End Select
         ' This runs after every branch, including a cancelled delete, so the grid always reloads
         ' once the dialog closes.
+        PopulateDG(txtDefault.Text)
+    End Sub
+
+    Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
         PopulateDG(txtDefault.Text)
     End Sub
 End Class

@@ -307,6 +307,7 @@ Public Class frmPatientEdit
                 If Not dgStage.ActiveRow Is Nothing AndAlso Not dgStage.ActiveRow.Cells("PatientStageID").Value Is Nothing Then
                     lPatientStageId = dgStage.ActiveRow.Cells("PatientStageID").Value
                     clsDatabaseFunctions.PatientStageDelete(lPatientStageId)
+                    UpdatePatientCurrentStage()
                 Else
                     MsgBox("Need to select a record to delete.", MsgBoxStyle.OkCancel, "No Record Selected")
                 End If

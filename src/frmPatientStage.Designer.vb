@@ -72,7 +72,6 @@ Partial Class frmPatientStage
         'btnSaveExit
         '
         Me.btnSaveExit.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnSaveExit.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnSaveExit.Location = New System.Drawing.Point(411, 210)
         Me.btnSaveExit.Name = "btnSaveExit"
         Me.btnSaveExit.Size = New System.Drawing.Size(75, 40)

@@ -67,10 +67,7 @@ Public Class frmPatientStage
         ' Check required fields (Stage, Outcome)
         If cmbStage.Text.Length = 0 Or cmbOutcome.Text.Length = 0 Then
             MsgBox("Stage and Outcome are required fields.", MsgBoxStyle.Exclamation, "Missing Data")
-            ' Cancels the OK result set on this button in the designer, so the dialog stays open
-            ' until both fields are filled in.
-            Me.DialogResult = System.Windows.Forms.DialogResult.None
-
+            ' The dialog stays open until both fields are filled in.
             Exit Sub
         End If
 
@@ -79,6 +76,10 @@ Public Class frmPatientStage
 
         ' Insert patient stage
         Call InsertPatientStage(lngPatientID, CLng(cmbStage.Value), CDate(cmbDate.Value), CDate(cmbDueDate.Value), CLng(cmbOutcome.Value), txtNote.Text)
+
+        ' The OK result is set here and not on the button in the designer: Mono closes a dialog
+        ' as soon as its result is set, before this handler could cancel it.
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
 
     End Sub
 

@@ -211,11 +211,13 @@ Public Class DatabaseFunctionsTests
 
     <Fact>
     Public Sub ContactsWithPicture()
-        Dim code As String = U("con"), company As Integer = NewKey()
+        Dim code As String = U("con"), company As Integer = NewKey(), other As Integer = NewKey()
         Assert.True(ContactInsert(code, "pos", "Ann", "Lee", "AL", "1", "2", "3", "4", "e@x", "note", True, 1, company, 1, New Byte() {1, 2, 3}))
         Dim id As Integer = CInt(One(ContactGetDataset("", code, "", ""))(0))
         Assert.Equal(id, CInt(One(ContactForCompanyGetDataset(CStr(company)))(0)))
-        Assert.True(ContactUpdate(id, code, "pos", "Anne", "Lee", "AL", "1", "2", "3", "4", "e@x", "note", True, 1, company, 1, New Byte() {4}))
+        Assert.True(ContactUpdate(id, code, "pos", "Anne", "Lee", "AL", "1", "2", "3", "4", "e@x", "note", True, 1, other, 1, New Byte() {4}))
+        Assert.Equal(0, Count(ContactForCompanyGetDataset(CStr(company))))
+        Assert.Equal(id, CInt(One(ContactForCompanyGetDataset(CStr(other)))(0)))
         Assert.True(ContactUpdateStatus(id, False))
         Assert.True(ContactUpdatePicture(id, New Byte() {9, 8}))
         Dim row As DataRow = One(ContactGetDataset("", code, "Anne", ""))

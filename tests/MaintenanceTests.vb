@@ -142,7 +142,23 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub Job6_Attachments_AddedWithANewTypeFromThePage_AndLoadedForUpdate()
+    Public Sub Rule_DefaultsSearch_ListsTheKeysThatStartWithTheTextTyped()
+        Dim listed As New List(Of Integer)
+        clsDatabaseFunctions.DefaultInsert(Tag & "find", "1")
+        clsDatabaseFunctions.DefaultInsert(Tag & "other", "2")
+        OnPage(Of frmDefaultView)("Defaults",
+            Sub(page)
+                For Each text As String In {Tag & "find", ""}
+                    SaveText(page.txtDefault, text, page.btnSearch)
+                    listed.Add(Count(CType(page.dg.DataSource, DataSet)))
+                Next
+            End Sub)
+
+        Assert.Equal({1, Count(clsDatabaseFunctions.DefaultGetDataset(""))}, listed)
+    End Sub
+
+    <Fact>
+    Public Sub Job6_Attachments_AddedWithANewTypeFromThePage_AndUpdatedKeepingTheirStoredFile()
         Dim source As String = NewFile()
         Dim typeListed As Boolean
         Dim loaded As String() = Nothing
@@ -151,7 +167,8 @@ Public Class MaintenanceTests
         gContactID = 0
         gAttachmentForiegnID = 0
         clsDatabaseFunctions.AttachmentTypeInsert(Tag & "old")
-        gAttachmentTypeID = CInt(One(clsDatabaseFunctions.AttachmentTypeGetDataset(Tag & "old", True))("AttachmentTypeID"))
+        Dim oldType As Integer = CInt(One(clsDatabaseFunctions.AttachmentTypeGetDataset(Tag & "old", True))("AttachmentTypeID"))
+        gAttachmentTypeID = oldType
         OnPage(Of frmAttachmentView)("Attachment",
             Sub(page)
                 Ui.OnDialog(Of frmAttachmentEdit)(
@@ -163,12 +180,14 @@ Public Class MaintenanceTests
                         SaveText(f.txtFileName, source, f.btnSaveExit)
                     End Sub)
                 ClickItem(page, "Insert")
-                ' Listed among the attachments of foreign ID 0, it is picked for Update.
+                ' Listed among the attachments of foreign ID 0, it is picked for Update, and only
+                ' its type is changed.
                 ClickRow(page.dg, Path.GetFileName(source), 2)
                 Ui.OnDialog(Of frmAttachmentEdit)(
                     Sub(f)
                         loaded = {f.txtFileName.Text, f.cmdType.Text}
-                        f.btnExit.PerformClick()
+                        f.cmdType.Text = Tag & "old"
+                        f.btnSaveExit.PerformClick()
                     End Sub)
                 ClickItem(page, "Update")
             End Sub)
@@ -177,7 +196,8 @@ Public Class MaintenanceTests
         Assert.True(typeListed)
         Assert.Equal(1, Count(clsDatabaseFunctions.AttachmentTypeGetDataset(Tag & "old", True)))
         Assert.Equal({CStr(row("AttachmentFileName")), Tag & "type"}, loaded)
-        Assert.Equal(One(clsDatabaseFunctions.AttachmentTypeGetDataset(Tag & "type", True))("AttachmentTypeID"), row("AttachmentTypeID"))
+        Assert.Equal(oldType, CInt(row("AttachmentTypeID")))
+        Assert.True(File.Exists(CStr(row("AttachmentFileName"))))
         File.Delete(CStr(row("AttachmentFileName")))
     End Sub
 

@@ -239,6 +239,59 @@ Public Class PatientTests
     End Sub
 
     <Fact>
+    Public Sub Rule_StageDialog_StaysOpenWithWhatWasTyped_AfterItsRequiredMessage()
+        Dim stage As String = U("Stage"), seen As New List(Of String), kept As String = Nothing
+        Assert.True(StageInsert(stage, True))
+        gPatientID = NewPatient()
+        Ui.OnDialog(Of frmPatientStage)(
+            Sub(s)
+                s.cmbStage.Text = stage
+                Ui.OnMessageBox("OK", AddressOf seen.Add)
+                s.btnSaveExit.PerformClick()
+                ' Answered once the dialog has gone on with its own loop, if it is still open.
+                Ui.OnDialog(Of frmPatientStage)(
+                    Sub(again)
+                        kept = again.cmbStage.Text
+                        again.btnExit.PerformClick()
+                    End Sub)
+            End Sub)
+        Using dialog As New frmPatientStage
+            dialog.ShowDialog()
+        End Using
+        Ui.StopWaiting()
+
+        Assert.Equal({"Stage and Outcome are required fields."}, seen)
+        Assert.Equal(stage, kept)
+    End Sub
+
+    <Fact>
+    Public Sub Rule_RemovingTheNewestStage_MakesTheOneBeforeItCurrent()
+        Dim id As Long = NewPatient(), newer As String = U("Stage"), older As String = U("Stage"), outcome As String = U("Outcome")
+        Assert.True(StageInsert(newer, True) And StageInsert(older, True) And OutcomeInsert(outcome, True))
+        Dim outcomeID As Long = CLng(One(OutcomeGetDatasetByOutcomeName(outcome))(0))
+        Assert.True(PatientStageInsert(id, CLng(One(StageGetDatasetByStageDescription(older))(0)), Today.AddDays(-30), Today, outcomeID, "") And
+            PatientStageInsert(id, CLng(One(StageGetDatasetByStageDescription(newer))(0)), Today, Today, outcomeID, "") And
+            PatientCurrentStageUpdate(id, newer, outcome))
+        Dim shown As String = Nothing
+
+        OnPage(Of frmPatientsView)("Patient",
+            Sub(page)
+                ClickRow(page.dg, Search(page, id))
+                Ui.OnDialog(Of frmPatientEdit)(
+                    Sub(f)
+                        ClickRow(f.dgStage, newer, 5)
+                        f.btnRemove.PerformClick()
+                        shown = f.lblCurrentStage.Text
+                        f.btnExit.PerformClick()
+                    End Sub)
+                ClickItem(page, "Update")
+            End Sub)
+
+        Assert.Equal(older, shown)
+        Assert.Equal(older, One(PatientGetDatasetByPatientID(id))("PatientCurrentStage"))
+    End Sub
+
+    <Fact>
     Public Sub Job5_TrialVisits_TheAddRowInsertsAVisit_ThatAnEditThenUpdates_AndTheSummaryIsSaved()
         Dim site As String = NewSite(), id As Long = NewPatient(site), machine As Long = NewMachine(), humidifier As String = U("Hum")
         Dim machineName As String = CStr(One(MachineGetDatasetByMachineID(machine))("MachineName"))

@@ -1088,6 +1088,15 @@ Namespace DeKlaritPatientTracking
             End Set
         End Property
 
+        Public Property CompanyID() As Integer
+            Get
+                Return GetColumn(Of Integer)("CompanyID")
+            End Get
+            Set(ByVal value As Integer)
+                SetColumn("CompanyID", value)
+            End Set
+        End Property
+
         Public Property DepartmentID() As Integer
             Get
                 Return GetColumn(Of Integer)("DepartmentID")
