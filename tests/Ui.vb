@@ -64,8 +64,6 @@ Friend Module Ui
     Public Function ClickRow(ByVal grid As DataGridView, ByVal text As String, Optional ByVal column As Integer = 1) As DataGridViewRow
         Dim row As DataGridViewRow = grid.Rows.Cast(Of DataGridViewRow)().Single(Function(r) Convert.ToString(r.Cells(column).Value).EndsWith(text))
         grid.CurrentCell = row.Cells(column)
-        Dim mouseDown As MethodInfo = GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        mouseDown.Invoke(grid, New Object() {New DataGridViewCellMouseEventArgs(column, row.Index, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
         Return row
     End Function
 
