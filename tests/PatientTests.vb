@@ -239,6 +239,36 @@ Public Class PatientTests
     End Sub
 
     <Fact>
+    Public Sub Rule_StageGrid_ListsExactlyThePatientsStages_AfterAClickUnderThemAndAReload()
+        Dim id As Long = NewPatient(), stage As String = U("Stage"), outcome As String = U("Outcome")
+        Assert.True(StageInsert(stage, True) And OutcomeInsert(outcome, True))
+        Dim stageID As Long = CLng(One(StageGetDatasetByStageDescription(stage))(0)), outcomeID As Long = CLng(One(OutcomeGetDatasetByOutcomeName(outcome))(0))
+        Assert.True(PatientStageInsert(id, stageID, Today.AddDays(-30), Today, outcomeID, "") And PatientStageInsert(id, stageID, Today, Today, outcomeID, ""))
+        Dim shown As New List(Of Long)
+
+        OnPage(Of frmPatientsView)("Patient",
+            Sub(page)
+                ClickRow(page.dg, Search(page, id))
+                Ui.OnDialog(Of frmPatientEdit)(
+                    Sub(f)
+                        ' The click lands under the last stage, then the stage dialog is closed unsaved.
+                        Dim grid As DataGridView = f.dgStage
+                        MouseClick(grid, 2, "StageDescription")
+                        Ui.OnDialog(Of frmPatientStage)(Sub(s) s.btnExit.PerformClick())
+                        f.btnUpdateStage.PerformClick()
+                        For Each row As DataGridViewRow In grid.Rows
+                            If Not row.IsNewRow Then shown.Add(CLng(CType(row.DataBoundItem, DataRowView)("PatientStageID")))
+                        Next
+                        f.btnExit.PerformClick()
+                    End Sub)
+                ClickItem(page, "Update")
+            End Sub)
+
+        shown.Sort()
+        Assert.Equal(Ids(PatientStageGetDatasetByPatientID(id)), shown)
+    End Sub
+
+    <Fact>
     Public Sub Rule_StageDialog_StaysOpenWithWhatWasTyped_AfterItsRequiredMessage()
         Dim stage As String = U("Stage"), seen As New List(Of String), kept As String = Nothing
         Assert.True(StageInsert(stage, True))
@@ -379,6 +409,64 @@ Public Class PatientTests
             End Sub)
 
         Assert.Equal(New Object() {"Full face", "Nasal pillows"}, {visits(0)("PatientTherapyMask"), visits(1)("PatientTherapyMask")})
+    End Sub
+
+    <Fact>
+    Public Sub Rule_TrialVisits_AVisitTypedCellByCellInTheAddRow_IsListedAsStoredAfterTheReload_AndAnUntouchedAddRowAddsNothing()
+        Dim id As Long = NewPatient(), machine As Long = NewMachine(), humidifier As String = U("Hum")
+        Assert.True(HumidifierInsert(humidifier, True) And Visit(id, machine, Today) And Visit(id, machine, Today))
+        Dim humidifierID As Long = CLng(One(HumidifierGetDatasetByHumidifierName(humidifier))(0))
+        Dim seen As New List(Of String), listed As New List(Of Object()), blank As Boolean, untouched As Integer
+
+        OnPage(Of frmPatientsView)("Patient",
+            Sub(page)
+                ClickRow(page.dg, Search(page, id))
+                Ui.OnDialog(Of frmPatientEdit)(
+                    Sub(f)
+                        Ui.OnDialog(Of frmCPAPTrial)(
+                            Sub(t)
+                                Dim grid As DataGridView = t.dg
+                                Ui.OnMessageBox("OK", AddressOf seen.Add)
+                                ' Typed a cell at a time with the mouse, then committed by a click on the visit above.
+                                MouseClick(grid, grid.NewRowIndex, "PatientTherapyMask")
+                                grid.BeginEdit(True)
+                                grid.EditingControl.Text = "Pillows"
+                                MouseClick(grid, grid.CurrentCell.RowIndex, "PatientTherapyChinstrap")
+                                grid.BeginEdit(True)
+                                grid.EditingControl.Text = "Strap"
+                                MouseClick(grid, grid.CurrentCell.RowIndex, "MachineID")
+                                grid.CurrentRow.Cells("MachineID").Value = machine
+                                grid.CurrentRow.Cells("HumidifierID").Value = humidifierID
+                                MouseClick(grid, 0, "PatientTherapyMask")
+                                Application.DoEvents()
+                                For Each row As DataGridViewRow In grid.Rows
+                                    If row.IsNewRow Then
+                                        blank = row.Index = grid.Rows.Count - 1 AndAlso row.Cells("PatientTherapyMask").Value Is Nothing
+                                    Else
+                                        Dim item As DataRowView = CType(row.DataBoundItem, DataRowView)
+                                        listed.Add({item("PatientTherapyInfoID"), item("PatientTherapyMask"), item("PatientTherapyChinstrap")})
+                                    End If
+                                Next
+                                ' The add-row clicked and left untouched.
+                                MouseClick(grid, grid.NewRowIndex, "PatientTherapyMask")
+                                MouseClick(grid, 0, "PatientTherapyMask")
+                                untouched = grid.Rows.Count
+                                Ui.StopWaiting()
+                                t.Close()
+                            End Sub)
+                        f.btnTrial.PerformClick()
+                        f.btnExit.PerformClick()
+                    End Sub)
+                ClickItem(page, "Update")
+            End Sub)
+
+        Assert.Empty(seen)
+        Dim stored = From r As DataRow In PatientTherapyInfoGetDatasetByPatientID(id).Tables(0).Rows
+                     Select New Object() {r("PatientTherapyInfoID"), r("PatientTherapyMask"), r("PatientTherapyChinstrap")}
+        Assert.Equal(stored.ToList(), listed)
+        Assert.Equal({"Pillows", "Strap"}, listed.Last().Skip(1))
+        Assert.True(blank)
+        Assert.Equal(4, untouched)
     End Sub
 
     <Fact>

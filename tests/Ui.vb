@@ -67,6 +67,18 @@ Friend Module Ui
         Return row
     End Function
 
+    ''' <summary>Clicks the grid with the mouse at the middle of the cell in that row and column;
+    ''' for a row past the last, where that row would be drawn.</summary>
+    Public Sub MouseClick(ByVal grid As DataGridView, ByVal row As Integer, ByVal column As String)
+        Dim last As Integer = Math.Min(row, grid.Rows.Count - 1)
+        Dim cell As System.Drawing.Rectangle = grid.GetCellDisplayRectangle(grid.Columns(column).Index, last, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2 + (row - last) * cell.Height, 0)
+        For Each name As String In {"OnMouseDown", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, New Object() {e})
+        Next
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Double-clicks the grid row whose first shown column holds text, and lets the
     ''' grid raise DoubleClickRow.</summary>
     Public Sub DoubleClickRow(ByVal grid As DataGridView, ByVal text As String)

@@ -14,7 +14,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private mView As DataView
         Private mTable As DataTable
         Private mBinding As Boolean
-        Private mEnding As Boolean
+        Private mAdding As Boolean
         Private mUnchangedRow As DataRow
 
         Public Event InitializeLayout As EventHandler(Of InitializeLayoutEventArgs)
@@ -95,7 +95,7 @@ Namespace Infragistics.Win.UltraWinGrid
             Dim over As UltraGridOverride = DisplayLayout.Override
             Dim fill As Boolean = DisplayLayout.AutoFitStyle = AutoFitStyle.ResizeAllColumns
             AutoSizeColumnsMode = If(fill, DataGridViewAutoSizeColumnsMode.Fill, DataGridViewAutoSizeColumnsMode.None)
-            AllowUserToAddRows = over.AllowAddNew = AllowAddNew.Yes OrElse over.AllowAddNew = AllowAddNew.TemplateOnBottom
+            AllowUserToAddRows = over.AllowAddNew = AllowAddNew.TemplateOnBottom
             AllowUserToDeleteRows = over.AllowDelete = DefaultableBoolean.True
             [ReadOnly] = over.AllowUpdate <> DefaultableBoolean.True
             If over.MinRowHeight > 0 Then RowTemplate.Height = over.MinRowHeight
@@ -128,30 +128,44 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ' Moving off a changed row raises BeforeRowUpdate first; cancelling keeps the user in the
         ' row with the typed data. Otherwise an existing row's edit is ended here, and a new row
-        ' is committed by the move itself. Moves asked for while the open cell edit is being
-        ' ended here are refused.
+        ' is committed by the move itself; a new row left untouched is dropped. Moving to the
+        ' add-row makes a new row there, with the add-row under it.
         Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer,
                 setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
-            If Not mBinding AndAlso CurrentCell IsNot Nothing AndAlso rowIndex <> CurrentCell.RowIndex Then
-                If mEnding Then Return False
-                If IsCurrentCellInEditMode Then
-                    mEnding = True
-                    Try
-                        If Not EndEdit() Then Return False
-                    Finally
-                        mEnding = False
-                    End Try
-                End If
+            If mBinding OrElse mAdding Then Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Dim toAddRow As Boolean = rowIndex >= 0 AndAlso rowIndex = NewRowIndex AndAlso MyBase.Rows(rowIndex).DataBoundItem Is Nothing
+            If CurrentCell IsNot Nothing AndAlso rowIndex <> CurrentCell.RowIndex Then
+                If IsCurrentCellInEditMode AndAlso Not EndEdit() Then Return False
                 Dim item As DataRowView = TryCast(CurrentRow.DataBoundItem, DataRowView)
                 If item IsNot Nothing AndAlso IsChanged(item) Then
                     Dim args As New CancelableRowEventArgs(New UltraGridRow(Me, item.Row))
                     RaiseEvent BeforeRowUpdate(Me, args)
                     If args.Cancel Then Return False
                     If Not item.IsNew Then item.EndEdit()
+                ElseIf item IsNot Nothing AndAlso item.IsNew Then
+                    If toAddRow Then Return False
+                    AddRow(AddressOf item.CancelEdit)
                 End If
+            End If
+            If toAddRow Then
+                AddRow(Sub() mView.AddNew())
+                rowIndex = NewRowIndex - 1
             End If
             Return MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
         End Function
+
+        ' Adds or drops the view's new row with the add-row out of the way, so that Mono's grid
+        ' neither moves onto it nor starts its own new row there.
+        Private Sub AddRow(change As Action)
+            mAdding = True
+            Try
+                AllowUserToAddRows = False
+                change()
+                AllowUserToAddRows = True
+            Finally
+                mAdding = False
+            End Try
+        End Sub
 
         ' Holds a cell's new value in the row's edit until the user leaves the row, so that
         ' BeforeRowUpdate can still cancel it.
@@ -176,10 +190,11 @@ Namespace Infragistics.Win.UltraWinGrid
             Return False
         End Function
 
-        ' False for a row that holds only its columns' default values.
+        ' False for a row that holds only its columns' default values, or the empty text that
+        ' Mono's grid stores for a cell opened and left without typing.
         Private Shared Function HasData(row As DataRow) As Boolean
             For Each column As DataColumn In row.Table.Columns
-                If Not Object.Equals(row(column), column.DefaultValue) Then Return True
+                If Not Object.Equals(row(column), column.DefaultValue) AndAlso Not "".Equals(row(column)) Then Return True
             Next
             Return False
         End Function
@@ -189,26 +204,17 @@ Namespace Infragistics.Win.UltraWinGrid
         End Sub
 
         ' The row is in the table now. The handler may rebind this grid, so it runs once the
-        ' grid has finished with the edit. An edit that changed nothing is not reported, and an
-        ' add-row left empty is dropped.
+        ' grid has finished with the edit. An edit that changed nothing is not reported.
         Private Sub TableRowChanged(sender As Object, e As DataRowChangeEventArgs)
             If mBinding Then Return
             If e.Action <> DataRowAction.Add AndAlso e.Action <> DataRowAction.Change Then Return
             If e.Action = DataRowAction.Change AndAlso e.Row Is mUnchangedRow Then Return
-            If e.Action = DataRowAction.Add AndAlso Not HasData(e.Row) Then
-                If IsHandleCreated Then BeginInvoke(New Action(Of DataRow)(AddressOf DropRow), e.Row)
-                Return
-            End If
             Dim args As New RowEventArgs(New UltraGridRow(Me, e.Row))
             If IsHandleCreated Then
                 BeginInvoke(New Action(Of RowEventArgs)(AddressOf RaiseAfterRowUpdate), args)
             Else
                 RaiseAfterRowUpdate(args)
             End If
-        End Sub
-
-        Private Sub DropRow(row As DataRow)
-            If row.RowState = DataRowState.Added Then row.Table.Rows.Remove(row)
         End Sub
 
         Private Sub RaiseAfterRowUpdate(args As RowEventArgs)
