@@ -127,19 +127,13 @@ Public Class PatientTests
         Dim site As String = NewSite(), id As Long = NewPatient(site)
         Dim loaded As Object() = Nothing
 
-        OnPage(Of frmPatientsView)("Patient",
-            Sub(page)
-                ClickRow(page.dg, Search(page, id))
-                Ui.OnDialog(Of frmPatientEdit)(
-                    Sub(f)
-                        loaded = {f.txtLastName.Text, f.cmbDOB.Value, f.rbMale.Checked, f.txtWeight.Value, f.cmbReferralDate.Value, f.cmbSite.Text,
-                            f.txtBMI.Value, f.txtESS.Value, f.txtBerlinPos.Value, f.txtAHI.Value, f.lblCurrentStage.Text, f.txtNotes.Text, f.chkActive.Checked}
-                        f.txtBMI.Text = "30"
-                        f.txtNotes.Text = "edited"
-                        f.btnSaveExit.PerformClick()
-                        f.btnExit.PerformClick()
-                    End Sub)
-                ClickItem(page, "Update")
+        OnPatientEdit(id,
+            Sub(f)
+                loaded = {f.txtLastName.Text, f.cmbDOB.Value, f.rbMale.Checked, f.txtWeight.Value, f.cmbReferralDate.Value, f.cmbSite.Text,
+                    f.txtBMI.Value, f.txtESS.Value, f.txtBerlinPos.Value, f.txtAHI.Value, f.lblCurrentStage.Text, f.txtNotes.Text, f.chkActive.Checked}
+                f.txtBMI.Text = "30"
+                f.txtNotes.Text = "edited"
+                f.btnSaveExit.PerformClick()
             End Sub)
 
         Assert.Equal(New Object() {"Last", #1/2/1970#, True, 80D, #1/1/2000#, site, 25D, 5D, 1D, 10D, "Stage", "Notes", True}, loaded)
@@ -190,41 +184,35 @@ Public Class PatientTests
         Assert.True(StageInsert(newer, True) And StageInsert(older, True) And OutcomeInsert(outcome, True))
         Dim seen As New List(Of String), dueDate As Object = Nothing, cancelled As Object = Nothing, current As String = Nothing, left As List(Of Long) = Nothing
 
-        OnPage(Of frmPatientsView)("Patient",
-            Sub(page)
-                ClickRow(page.dg, Search(page, id))
-                Ui.OnDialog(Of frmPatientEdit)(
-                    Sub(f)
-                        ' Closed unsaved while the patient has no stage: its current stage is saved blank.
-                        Ui.OnDialog(Of frmPatientStage)(Sub(s) s.btnExit.PerformClick())
-                        f.btnUpdateStage.PerformClick()
-                        cancelled = One(PatientGetDatasetByPatientID(id))("PatientCurrentStage")
-                        Ui.OnDialog(Of frmPatientStage)(
-                            Sub(s)
-                                dueDate = s.cmbDueDate.Value
-                                Ui.OnMessageBox("OK", AddressOf seen.Add)
-                                s.btnSaveExit.PerformClick()
-                                s.cmbStage.Text = newer
-                                s.cmbOutcome.Text = outcome
-                                s.btnSaveExit.PerformClick()
-                            End Sub)
-                        f.btnUpdateStage.PerformClick()
-                        ' Added after it, but dated a month earlier.
-                        Ui.OnDialog(Of frmPatientStage)(
-                            Sub(s)
-                                s.cmbStage.Text = older
-                                s.cmbOutcome.Text = outcome
-                                s.cmbDate.Value = Today.AddDays(-30)
-                                s.btnSaveExit.PerformClick()
-                            End Sub)
-                        f.btnUpdateStage.PerformClick()
-                        current = f.lblCurrentStage.Text
-                        ClickRow(f.dgStage, older, 5)
-                        f.btnRemove.PerformClick()
-                        left = Ids(CType(f.dgStage.DataSource, DataSet))
-                        f.btnExit.PerformClick()
+        OnPatientEdit(id,
+            Sub(f)
+                ' Closed unsaved while the patient has no stage: its current stage is saved blank.
+                Ui.OnDialog(Of frmPatientStage)(Sub(s) s.btnExit.PerformClick())
+                f.btnUpdateStage.PerformClick()
+                cancelled = One(PatientGetDatasetByPatientID(id))("PatientCurrentStage")
+                Ui.OnDialog(Of frmPatientStage)(
+                    Sub(s)
+                        dueDate = s.cmbDueDate.Value
+                        Ui.OnMessageBox("OK", AddressOf seen.Add)
+                        s.btnSaveExit.PerformClick()
+                        s.cmbStage.Text = newer
+                        s.cmbOutcome.Text = outcome
+                        s.btnSaveExit.PerformClick()
                     End Sub)
-                ClickItem(page, "Update")
+                f.btnUpdateStage.PerformClick()
+                ' Added after it, but dated a month earlier.
+                Ui.OnDialog(Of frmPatientStage)(
+                    Sub(s)
+                        s.cmbStage.Text = older
+                        s.cmbOutcome.Text = outcome
+                        s.cmbDate.Value = Today.AddDays(-30)
+                        s.btnSaveExit.PerformClick()
+                    End Sub)
+                f.btnUpdateStage.PerformClick()
+                current = f.lblCurrentStage.Text
+                ClickRow(f.dgStage, older, 5)
+                f.btnRemove.PerformClick()
+                left = Ids(CType(f.dgStage.DataSource, DataSet))
             End Sub)
 
         Assert.Equal(Of Object)("", cancelled)
@@ -246,22 +234,16 @@ Public Class PatientTests
         Assert.True(PatientStageInsert(id, stageID, Today.AddDays(-30), Today, outcomeID, "") And PatientStageInsert(id, stageID, Today, Today, outcomeID, ""))
         Dim shown As New List(Of Long)
 
-        OnPage(Of frmPatientsView)("Patient",
-            Sub(page)
-                ClickRow(page.dg, Search(page, id))
-                Ui.OnDialog(Of frmPatientEdit)(
-                    Sub(f)
-                        ' The click lands under the last stage, then the stage dialog is closed unsaved.
-                        Dim grid As DataGridView = f.dgStage
-                        MouseClick(grid, 2, "StageDescription")
-                        Ui.OnDialog(Of frmPatientStage)(Sub(s) s.btnExit.PerformClick())
-                        f.btnUpdateStage.PerformClick()
-                        For Each row As DataGridViewRow In grid.Rows
-                            If Not row.IsNewRow Then shown.Add(CLng(CType(row.DataBoundItem, DataRowView)("PatientStageID")))
-                        Next
-                        f.btnExit.PerformClick()
-                    End Sub)
-                ClickItem(page, "Update")
+        OnPatientEdit(id,
+            Sub(f)
+                ' The click lands under the last stage, then the stage dialog is closed unsaved.
+                Dim grid As DataGridView = f.dgStage
+                MouseClick(grid, 2, "StageDescription")
+                Ui.OnDialog(Of frmPatientStage)(Sub(s) s.btnExit.PerformClick())
+                f.btnUpdateStage.PerformClick()
+                For Each row As DataGridViewRow In grid.Rows
+                    If Not row.IsNewRow Then shown.Add(CLng(CType(row.DataBoundItem, DataRowView)("PatientStageID")))
+                Next
             End Sub)
 
         shown.Sort()
@@ -304,17 +286,11 @@ Public Class PatientTests
             PatientCurrentStageUpdate(id, newer, outcome))
         Dim shown As String = Nothing
 
-        OnPage(Of frmPatientsView)("Patient",
-            Sub(page)
-                ClickRow(page.dg, Search(page, id))
-                Ui.OnDialog(Of frmPatientEdit)(
-                    Sub(f)
-                        ClickRow(f.dgStage, newer, 5)
-                        f.btnRemove.PerformClick()
-                        shown = f.lblCurrentStage.Text
-                        f.btnExit.PerformClick()
-                    End Sub)
-                ClickItem(page, "Update")
+        OnPatientEdit(id,
+            Sub(f)
+                ClickRow(f.dgStage, newer, 5)
+                f.btnRemove.PerformClick()
+                shown = f.lblCurrentStage.Text
             End Sub)
 
         Assert.Equal(older, shown)
@@ -331,43 +307,32 @@ Public Class PatientTests
         Assert.True(PatientTherapyInfoSymptomsUpdate(id, "snores", machineName, "SN1", "Full face", "Strap", "ok"))
         Dim summary As String() = Nothing, names As Object() = Nothing, refused As New List(Of String), addedID As Object = Nothing
 
-        OnPage(Of frmPatientsView)("Patient",
-            Sub(page)
-                ClickRow(page.dg, Search(page, id))
-                Ui.OnDialog(Of frmPatientEdit)(
-                    Sub(f)
-                        Ui.OnDialog(Of frmCPAPTrial)(
-                            Sub(t)
-                                summary = {t.txtSymptoms.Text, t.cmbMachine.Text, t.txtMachineSerialNo.Text, t.txtMaskIssued.Text, t.txtChinstrap.Text, t.txtGeneralComment.Text}
-                                t.txtMaskIssued.Text = "Nasal"
-                                t.btnSave.PerformClick()
-                                Dim grid As DataGridView = t.dg
-                                names = {grid.Rows(0).Cells("MachineID").FormattedValue, grid.Rows(0).Cells("HumidifierID").FormattedValue}
-                                ' A visit typed into the add-row is committed by moving to the first row,
-                                ' which is refused until it has a machine and a humidifier.
-                                grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("PatientTherapyMask")
-                                Application.DoEvents()
-                                grid.CurrentCell.Value = "Pillows"
-                                Ui.OnMessageBox("OK", AddressOf refused.Add)
-                                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
-                                grid.CurrentRow.Cells("MachineID").Value = machine
-                                Ui.OnMessageBox("OK", AddressOf refused.Add)
-                                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
-                                grid.CurrentRow.Cells("HumidifierID").Value = humidifierID
-                                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
-                                Application.DoEvents()
-                                ' The new visit, edited and committed again.
-                                addedID = CType(grid.Rows(1).DataBoundItem, DataRowView)("PatientTherapyInfoID")
-                                grid.CurrentCell = grid.Rows(1).Cells("PatientTherapyMask")
-                                grid.CurrentCell.Value = "Pillows 2"
-                                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
-                                Application.DoEvents()
-                                t.Close()
-                            End Sub)
-                        f.btnTrial.PerformClick()
-                        f.btnExit.PerformClick()
-                    End Sub)
-                ClickItem(page, "Update")
+        OnTrial(id,
+            Sub(t)
+                summary = {t.txtSymptoms.Text, t.cmbMachine.Text, t.txtMachineSerialNo.Text, t.txtMaskIssued.Text, t.txtChinstrap.Text, t.txtGeneralComment.Text}
+                t.txtMaskIssued.Text = "Nasal"
+                t.btnSave.PerformClick()
+                Dim grid As DataGridView = t.dg
+                names = {grid.Rows(0).Cells("MachineID").FormattedValue, grid.Rows(0).Cells("HumidifierID").FormattedValue}
+                ' A visit typed into the add-row is committed by moving to the first row,
+                ' which is refused until it has a machine and a humidifier.
+                grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("PatientTherapyMask")
+                Application.DoEvents()
+                grid.CurrentCell.Value = "Pillows"
+                Ui.OnMessageBox("OK", AddressOf refused.Add)
+                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
+                grid.CurrentRow.Cells("MachineID").Value = machine
+                Ui.OnMessageBox("OK", AddressOf refused.Add)
+                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
+                grid.CurrentRow.Cells("HumidifierID").Value = humidifierID
+                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
+                Application.DoEvents()
+                ' The new visit, edited and committed again.
+                addedID = CType(grid.Rows(1).DataBoundItem, DataRowView)("PatientTherapyInfoID")
+                grid.CurrentCell = grid.Rows(1).Cells("PatientTherapyMask")
+                grid.CurrentCell.Value = "Pillows 2"
+                grid.CurrentCell = grid.Rows(0).Cells("PatientTherapyMask")
+                Application.DoEvents()
             End Sub)
 
         Assert.Equal({"snores", machineName, "SN1", "Full face", "Strap", "ok"}, summary)
@@ -385,27 +350,16 @@ Public Class PatientTests
         Assert.True(Visit(id, machine, Today) And Visit(id, machine, Today))
         Dim visits As DataRowCollection = Nothing
 
-        OnPage(Of frmPatientsView)("Patient",
-            Sub(page)
-                ClickRow(page.dg, Search(page, id))
-                Ui.OnDialog(Of frmPatientEdit)(
-                    Sub(f)
-                        Ui.OnDialog(Of frmCPAPTrial)(
-                            Sub(t)
-                                ' Typed into the second visit's cell as a user does, then the user moves to the add-row.
-                                Dim grid As DataGridView = t.dg
-                                grid.CurrentCell = grid.Rows(1).Cells("PatientTherapyMask")
-                                grid.BeginEdit(True)
-                                grid.EditingControl.Text = "Nasal pillows"
-                                grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("PatientTherapyMask")
-                                Application.DoEvents()
-                                visits = PatientTherapyInfoGetDatasetByPatientID(id).Tables(0).Rows
-                                t.Close()
-                            End Sub)
-                        f.btnTrial.PerformClick()
-                        f.btnExit.PerformClick()
-                    End Sub)
-                ClickItem(page, "Update")
+        OnTrial(id,
+            Sub(t)
+                ' Typed into the second visit's cell as a user does, then the user moves to the add-row.
+                Dim grid As DataGridView = t.dg
+                grid.CurrentCell = grid.Rows(1).Cells("PatientTherapyMask")
+                grid.BeginEdit(True)
+                grid.EditingControl.Text = "Nasal pillows"
+                grid.CurrentCell = grid.Rows(grid.NewRowIndex).Cells("PatientTherapyMask")
+                Application.DoEvents()
+                visits = PatientTherapyInfoGetDatasetByPatientID(id).Tables(0).Rows
             End Sub)
 
         Assert.Equal(New Object() {"Full face", "Nasal pillows"}, {visits(0)("PatientTherapyMask"), visits(1)("PatientTherapyMask")})
@@ -418,46 +372,35 @@ Public Class PatientTests
         Dim humidifierID As Long = CLng(One(HumidifierGetDatasetByHumidifierName(humidifier))(0))
         Dim seen As New List(Of String), listed As New List(Of Object()), blank As Boolean, untouched As Integer
 
-        OnPage(Of frmPatientsView)("Patient",
-            Sub(page)
-                ClickRow(page.dg, Search(page, id))
-                Ui.OnDialog(Of frmPatientEdit)(
-                    Sub(f)
-                        Ui.OnDialog(Of frmCPAPTrial)(
-                            Sub(t)
-                                Dim grid As DataGridView = t.dg
-                                Ui.OnMessageBox("OK", AddressOf seen.Add)
-                                ' Typed a cell at a time with the mouse, then committed by a click on the visit above.
-                                MouseClick(grid, grid.NewRowIndex, "PatientTherapyMask")
-                                grid.BeginEdit(True)
-                                grid.EditingControl.Text = "Pillows"
-                                MouseClick(grid, grid.CurrentCell.RowIndex, "PatientTherapyChinstrap")
-                                grid.BeginEdit(True)
-                                grid.EditingControl.Text = "Strap"
-                                MouseClick(grid, grid.CurrentCell.RowIndex, "MachineID")
-                                grid.CurrentRow.Cells("MachineID").Value = machine
-                                grid.CurrentRow.Cells("HumidifierID").Value = humidifierID
-                                MouseClick(grid, 0, "PatientTherapyMask")
-                                Application.DoEvents()
-                                For Each row As DataGridViewRow In grid.Rows
-                                    If row.IsNewRow Then
-                                        blank = row.Index = grid.Rows.Count - 1 AndAlso row.Cells("PatientTherapyMask").Value Is Nothing
-                                    Else
-                                        Dim item As DataRowView = CType(row.DataBoundItem, DataRowView)
-                                        listed.Add({item("PatientTherapyInfoID"), item("PatientTherapyMask"), item("PatientTherapyChinstrap")})
-                                    End If
-                                Next
-                                ' The add-row clicked and left untouched.
-                                MouseClick(grid, grid.NewRowIndex, "PatientTherapyMask")
-                                MouseClick(grid, 0, "PatientTherapyMask")
-                                untouched = grid.Rows.Count
-                                Ui.StopWaiting()
-                                t.Close()
-                            End Sub)
-                        f.btnTrial.PerformClick()
-                        f.btnExit.PerformClick()
-                    End Sub)
-                ClickItem(page, "Update")
+        OnTrial(id,
+            Sub(t)
+                Dim grid As DataGridView = t.dg
+                Ui.OnMessageBox("OK", AddressOf seen.Add)
+                ' Typed a cell at a time with the mouse, then committed by a click on the visit above.
+                MouseClick(grid, grid.NewRowIndex, "PatientTherapyMask")
+                grid.BeginEdit(True)
+                grid.EditingControl.Text = "Pillows"
+                MouseClick(grid, grid.CurrentCell.RowIndex, "PatientTherapyChinstrap")
+                grid.BeginEdit(True)
+                grid.EditingControl.Text = "Strap"
+                MouseClick(grid, grid.CurrentCell.RowIndex, "MachineID")
+                grid.CurrentRow.Cells("MachineID").Value = machine
+                grid.CurrentRow.Cells("HumidifierID").Value = humidifierID
+                MouseClick(grid, 0, "PatientTherapyMask")
+                Application.DoEvents()
+                For Each row As DataGridViewRow In grid.Rows
+                    If row.IsNewRow Then
+                        blank = row.Index = grid.Rows.Count - 1 AndAlso row.Cells("PatientTherapyMask").Value Is Nothing
+                    Else
+                        Dim item As DataRowView = CType(row.DataBoundItem, DataRowView)
+                        listed.Add({item("PatientTherapyInfoID"), item("PatientTherapyMask"), item("PatientTherapyChinstrap")})
+                    End If
+                Next
+                ' The add-row clicked and left untouched.
+                MouseClick(grid, grid.NewRowIndex, "PatientTherapyMask")
+                MouseClick(grid, 0, "PatientTherapyMask")
+                untouched = grid.Rows.Count
+                Ui.StopWaiting()
             End Sub)
 
         Assert.Empty(seen)
@@ -497,6 +440,34 @@ Public Class PatientTests
         For Each list As Func(Of Long, DataSet) In lists
             Assert.Equal(#2/1/2020#, One(list(id))(3))
         Next
+    End Sub
+
+    ''' <summary>Opens the patient from the Patient page's Update, runs work on the edit form and
+    ''' leaves it by Exit.</summary>
+    Private Shared Sub OnPatientEdit(ByVal id As Long, ByVal work As Action(Of frmPatientEdit))
+        OnPage(Of frmPatientsView)("Patient",
+            Sub(page)
+                ClickRow(page.dg, Search(page, id))
+                Ui.OnDialog(Of frmPatientEdit)(
+                    Sub(f)
+                        work(f)
+                        f.btnExit.PerformClick()
+                    End Sub)
+                ClickItem(page, "Update")
+            End Sub)
+    End Sub
+
+    ''' <summary>Opens the patient's CPAP trial form from the edit form, runs work on it and closes it.</summary>
+    Private Shared Sub OnTrial(ByVal id As Long, ByVal work As Action(Of frmCPAPTrial))
+        OnPatientEdit(id,
+            Sub(f)
+                Ui.OnDialog(Of frmCPAPTrial)(
+                    Sub(t)
+                        work(t)
+                        t.Close()
+                    End Sub)
+                f.btnTrial.PerformClick()
+            End Sub)
     End Sub
 
     ''' <summary>Lists the patient on the page by first name; returns the name.</summary>
