@@ -1569,8 +1569,8 @@ Public Class clsDatabaseFunctions
 #Region " DTO SQL Patient "
 
     ''' <summary>
-    ''' The five filters are passed straight to the view adapter in this order. Fill errors are
-    ''' swallowed, so an empty dataset may mean either "no match" or "read failed".
+    ''' The five filters are passed straight to the view adapter in this order. A fill error is
+    ''' shown to the user, and the dataset is still returned, possibly with no rows.
     ''' </summary>
     Public Shared Function PatientGetDataset(ByVal strFirstName As String, ByVal strLastName As String, ByVal strStage As String, ByVal strOutcome As String, ByVal strSite As String, ByVal blnIsActive As Boolean) As DataSet
         Dim dtaLocal As vwPatientDataAdapter
@@ -1581,7 +1581,7 @@ Public Class clsDatabaseFunctions
             dtaLocal = New vwPatientDataAdapter
             dtaLocal.Fill(dstLocal, strFirstName, strLastName, strStage, strOutcome, strSite, blnIsActive)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return dstLocal
@@ -1662,11 +1662,12 @@ Public Class clsDatabaseFunctions
             dstMain = New DataSet
             ' Fill the Dataset
             sqlDaMain.Fill(dstMain)
-            sqlConMain.Close()
         Catch ex As Exception
             ' Any error, including an unreachable server, gives Nothing rather than an empty
             ' dataset, so callers must test for Nothing before binding.
             dstMain = Nothing
+        Finally
+            sqlConMain.Close()
         End Try
 
         Return dstMain
@@ -1726,9 +1727,10 @@ Public Class clsDatabaseFunctions
             dstMain = New DataSet
             ' Fill the Dataset
             sqlDaMain.Fill(dstMain)
-            sqlConMain.Close()
         Catch ex As Exception
             dstMain = Nothing
+        Finally
+            sqlConMain.Close()
         End Try
 
         Return dstMain
@@ -1948,13 +1950,14 @@ Public Class clsDatabaseFunctions
             dstMain = New DataSet
             ' Fill the Dataset
             sqlDaMain.Fill(dstMain)
-            sqlConMain.Close()
         Catch ex As Exception
             ' The message is shown from the data layer and execution carries on to the Return. If
             ' the failure came before the dataset was created, the result is Nothing. If it came
             ' during the fill, the result is a dataset with no tables or a partly filled one.
             ' Callers must handle both cases.
             MsgBox(ex.Message)
+        Finally
+            sqlConMain.Close()
         End Try
 
         Return dstMain
@@ -2503,7 +2506,7 @@ Public Class clsDatabaseFunctions
             dtaLocal = New vwPatientBMIDataAdapter
             dtaLocal.Fill(dstLocal, longPatientID)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return dstLocal
@@ -2572,7 +2575,7 @@ Public Class clsDatabaseFunctions
             dtaLocal = New vwPatientAHIDataAdapter
             dtaLocal.Fill(dstLocal, longPatientID)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return dstLocal
@@ -2641,7 +2644,7 @@ Public Class clsDatabaseFunctions
             dtaLocal = New vwPatientBerlinPosDataAdapter
             dtaLocal.Fill(dstLocal, longPatientID)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return dstLocal
@@ -2714,7 +2717,7 @@ Public Class clsDatabaseFunctions
             dtaLocal = New vwPatientESSDataAdapter
             dtaLocal.Fill(dstLocal, longPatientID)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
         Return dstLocal
@@ -2918,12 +2921,13 @@ Public Class clsDatabaseFunctions
             dstMain = New DataSet
             ' Fill the Dataset
             sqlDaMain.Fill(dstMain)
-            sqlConMain.Close()
         Catch ex As Exception
             ' The message is shown and execution carries on to the Return. The result is Nothing
             ' if the failure came before the dataset was created, or an empty or partial dataset
             ' if it came during the fill.
             MsgBox(ex.Message)
+        Finally
+            sqlConMain.Close()
         End Try
 
         Return dstMain

@@ -61,6 +61,7 @@ Public Class frmAddressTypeView
                 frmEdit.ShowDialog()
 
             Case "Update"
+                If dg.ActiveRow Is Nothing Then Exit Select
                 val = dg.ActiveRow.Cells(0).Value
                 Try
                     ' A value that will not convert falls back to 0, the same ID Insert uses.
@@ -75,11 +76,12 @@ Public Class frmAddressTypeView
                 Dim msgRes = MsgBox("Are you sure you want to delete Address Type?", MsgBoxStyle.OkCancel, "Deleting Address Type")
                 Select Case msgRes
                     Case MsgBoxResult.Ok
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         val = dg.ActiveRow.Cells(0).Value
                         Try
-                            clsDatabaseFunctions.AddressTypeUpdateStatus(CInt(val), CStr(False))
+                            If Not clsDatabaseFunctions.AddressTypeUpdateStatus(CInt(val), CStr(False)) Then MsgBox("Remove operation cannot be completed")
                         Catch ex As Exception
-
+                            MsgBox("Remove operation cannot be completed : " & ex.Message)
                         End Try
                 End Select
             Case Else

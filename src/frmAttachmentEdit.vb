@@ -108,7 +108,7 @@ Public Class frmAttachmentEdit
 
             dsDefault = clsDatabaseFunctions.DefaultGetDataset(gstrSavePath)
             ' Reads the third column of the first default row for gstrSavePath. If no row comes
-            ' back, this throws and is swallowed, leaving strFilePath unset.
+            ' back, this throws, and the error is passed on to the save, which then stores nothing.
             strFinalDestination = CType(dsDefault.Tables(0).Rows(0).Item(2), String)
 
             If Not Directory.Exists(strFinalDestination) Then
@@ -131,17 +131,16 @@ Public Class frmAttachmentEdit
             End If
 
         Catch ex As Exception
-
+            Throw
         End Try
 
         Try
             ' File.Copy is called without overwrite, so it throws if the contact folder already
-            ' holds a file of that name. It also throws when strFilePath was never set. Either way
-            ' the function returns "", and that empty path is still passed to the insert or
-            ' update.
+            ' holds a file of that name. The error is passed on to the save, which then stores
+            ' nothing.
             File.Copy(txtFileName.Text, strFilePath)
         Catch ex As Exception
-            strFilePath = ""
+            Throw
         End Try
 
         Return strFilePath
@@ -158,7 +157,7 @@ Public Class frmAttachmentEdit
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
 
         Try
-            If String.IsNullOrEmpty(Me.txtFileName.Text) Or String.IsNullOrEmpty(Me.txtFileName.Text) Then
+            If String.IsNullOrEmpty(Me.txtFileName.Text) Or String.IsNullOrEmpty(Me.cmdType.Text) Then
                 MsgBox("Attachmemt is empty.", , "Data Error")
                 Exit Sub
             End If

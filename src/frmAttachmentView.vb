@@ -30,9 +30,11 @@ Public Class frmAttachmentView
                 gAttachmentID = 0
                 Dim edit As New frmAttachmentEdit
                 edit.ShowDialog()
+                edit.Dispose()
 
             Case "Update"
                 Dim ID As Object
+                If dg.ActiveRow Is Nothing Then Exit Select
                 ID = dg.ActiveRow.Cells(0).Value
 
                 Try
@@ -45,6 +47,7 @@ Public Class frmAttachmentView
 
                 Dim edit As New frmAttachmentEdit
                 edit.ShowDialog()
+                edit.Dispose()
 
             Case "Delete"
                 Dim res As MsgBoxResult = MsgBox("Are you sure you want to delete Attachment?", MsgBoxStyle.OkCancel, "Deleting Attachment")
@@ -55,17 +58,18 @@ Public Class frmAttachmentView
                         Dim da As New DeKlaritPatientTracking.xAttachmentDataAdapter
                         Dim ID As Object
 
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         ID = dg.ActiveRow.Cells(0).Value
 
                         Try
-                            ' The deletion reaches the database only through Update. Any failure
-                            ' is not reported, and the grid still reloads.
+                            ' The deletion reaches the database only through Update. A failure is
+                            ' shown, and the grid still reloads.
                             da.Fill(ds, ID)
 
                             ds.xAttachment(0).Delete()
                             da.Update(ds)
                         Catch ex As Exception
-
+                            MsgBox("Remove operation cannot be completed : " & ex.Message)
                         End Try
 
                 End Select

@@ -129,16 +129,15 @@ Partial Public Class frmCPAPTrial
 
             ' With no row for the patient, the summary fields stay empty.
             If ds.Tables(0).Rows.Count > 0 Then
-                ' Item returns Object. A DBNull in any of these columns fails the conversion to
-                ' text, so the Catch shows a message and the fields after it stay blank.
-                Me.txtSymptoms.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoSymptoms")
+                ' Item returns Object; ToString gives a DBNull column as empty text.
+                Me.txtSymptoms.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoSymptoms").ToString()
                 ' The summary holds the machine name as text, not a MachineID, so the combo is
                 ' matched by its displayed text.
-                Me.cmbMachine.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoMachineName")
-                Me.txtMachineSerialNo.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoMachineSerial")
-                Me.txtMaskIssued.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoMaskIssued")
-                Me.txtChinstrap.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoChinstrap")
-                Me.txtGeneralComment.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoGeneralComment")
+                Me.cmbMachine.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoMachineName").ToString()
+                Me.txtMachineSerialNo.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoMachineSerial").ToString()
+                Me.txtMaskIssued.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoMaskIssued").ToString()
+                Me.txtChinstrap.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoChinstrap").ToString()
+                Me.txtGeneralComment.Text = ds.Tables(0).Rows(0).Item("PatientTherapyInfoGeneralComment").ToString()
             End If
         Catch ex As Exception
             MsgBox("frmCPAPTrial, PopulateForm : " & ex.Message)

@@ -27,6 +27,7 @@ Public Class frmDefaultView
                 ApplicationVariables.gDefaultID = 0
                 Dim DefaultEdit As New frmDefaultEdit
                 DefaultEdit.ShowDialog()
+                DefaultEdit.Dispose()
             Case "Update"
                 Try
                     ' ActiveRow is Nothing when no row is selected, so reading the key throws and
@@ -38,6 +39,7 @@ Public Class frmDefaultView
                 End Try
                 Dim DefaultEdit As New frmDefaultEdit
                 DefaultEdit.ShowDialog()
+                DefaultEdit.Dispose()
             Case "Delete"
                 Dim x = MsgBox("Are you sure you want to delete Defaults?", MsgBoxStyle.OkCancel, "Deleting Defaults")
                 Select Case x
@@ -47,12 +49,12 @@ Public Class frmDefaultView
                         Try
                             Dim KeyValue = dg.ActiveRow.Cells.Item(0).Value
                             DA.Fill(Ds, KeyValue)
-                            ' If Fill returns no row, this index throws and the empty Catch skips
-                            ' the delete without a message.
+                            ' If no row is selected or Fill returns no row, this throws and the
+                            ' Catch shows that the delete could not be done.
                             Ds.xDefaults(0).Delete()
                             DA.Update(Ds)
                         Catch ex As Exception
-
+                            MsgBox("Remove operation cannot be completed : " & ex.Message)
                         End Try
                 End Select
             Case Else

@@ -51,14 +51,15 @@ Public Class frmDepartmentView
                         If dg.ActiveRow IsNot Nothing Then
                             Dim ActiveId As Object = dg.ActiveRow.Cells(0).Value
                             Try
-                                clsDatabaseFunctions.DepartmentUpdateStatus(CInt(ActiveId), False)
+                                If Not clsDatabaseFunctions.DepartmentUpdateStatus(CInt(ActiveId), False) Then MsgBox("Remove operation cannot be completed")
                             Catch ex As Exception
+                                MsgBox("Remove operation cannot be completed : " & ex.Message)
                             End Try
                         End If
                 End Select
             Case Else
         End Select
-        ' This runs after every branch, including Cancel, and reapplies only the code filter.
-        PopulateDG(Me.txtDepartmentCode.Text, "")
+        ' This runs after every branch, including Cancel, and reapplies the search filters.
+        PopulateDG(Me.txtDepartmentCode.Text, Me.txtDepartmentName.Text)
     End Sub
 End Class

@@ -31,7 +31,6 @@ Partial Class frmHumidifier
         '
         'btnSaveExit
         '
-        Me.btnSaveExit.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnSaveExit.Location = New System.Drawing.Point(226, 96)
         Me.btnSaveExit.Name = "btnSaveExit"
         Me.btnSaveExit.Size = New System.Drawing.Size(75, 40)

@@ -9,8 +9,10 @@ Public Class frmHumidifier
         Else
             InsertHumidifier(Me.txtHumidifier.Text, Me.chkActive.Checked)
         End If
-        ' This runs whether or not the save went ahead, so a rejected name still closes the dialog
-        ' after its message box.
+        ' The dialog closes, with OK, only once the label reports the save; after a rejected name
+        ' or a failed save it stays open with what was typed.
+        If Me.lblMessage.Text = "" Then Exit Sub
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
@@ -65,7 +67,11 @@ Public Class frmHumidifier
                 Dim blnFlag As Boolean
                 blnFlag = clsDatabaseFunctions.HumidifierInsert(strHumidifierName, blnIsActive)
 
-                Me.lblMessage.Text = "Humidifier has been added."
+                If blnFlag Then
+                    Me.lblMessage.Text = "Humidifier has been added."
+                Else
+                    MsgBox("Error inserting humidifier")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error inserting humidifier: " & ex.Message)
@@ -89,7 +95,11 @@ Public Class frmHumidifier
                 Dim blnFlag As Boolean
                 blnFlag = clsDatabaseFunctions.HumidifierUpdate(ApplicationVariables.gHumidifierID, strHumidifierName, blnIsActive)
 
-                Me.lblMessage.Text = "Humidifier has been updated."
+                If blnFlag Then
+                    Me.lblMessage.Text = "Humidifier has been updated."
+                Else
+                    MsgBox("Error updating humidifier")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error updating humidifier: " & ex.Message)

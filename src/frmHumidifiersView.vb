@@ -34,7 +34,7 @@ Public Class frmHumidifiersView
                 ' current Active filter.
                 Me.PopulateDg(chkActive.Checked)
             Case "Update"
-                If dg.Rows.Count > 0 Then
+                If dg.Rows.Count > 0 AndAlso dg.ActiveRow IsNot Nothing Then
                     ' Cells(0) is the hidden HumidifierID column, so the query must keep it first.
                     ApplicationVariables.gHumidifierID = CLng(dg.ActiveRow.Cells(0).Value)
                     frm = New frmHumidifier

@@ -10,6 +10,10 @@ Public Class frmMachine
         Else
             InsertMachine(txtMachine.Text, chkActive.Checked)
         End If
+        ' The dialog closes, with OK, only once the label reports the save; after a refused name
+        ' or a failed save it stays open with what was typed.
+        If lblMessage.Text = "" Then Exit Sub
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
 
@@ -55,7 +59,11 @@ Public Class frmMachine
                 MsgBox("Please enter a different machine name.")
             ElseIf ValidateMachineWhenInsert() Then
                 blnRtnValue = clsDatabaseFunctions.MachineInsert(strMachineName, blnIsActive)
-                lblMessage.Text = "Machine has been added."
+                If blnRtnValue Then
+                    lblMessage.Text = "Machine has been added."
+                Else
+                    MsgBox("Error inserting machine")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error inserting machine: " & ex.Message)
@@ -71,7 +79,11 @@ Public Class frmMachine
                 MsgBox("Please enter a different machine name.")
             ElseIf ValidateMachineWhenUpdate() Then
                 blnRtnValue = clsDatabaseFunctions.MachineUpdate(ApplicationVariables.gMachineID, strMachineName, blnIsActive)
-                lblMessage.Text = "Machine has been updated."
+                If blnRtnValue Then
+                    lblMessage.Text = "Machine has been updated."
+                Else
+                    MsgBox("Error updating machine")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error updating machine: " & ex.Message)

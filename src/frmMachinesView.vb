@@ -16,17 +16,19 @@ Public Class frmMachinesView
                 gMachineID = 0
                 Dim f As New frmMachine
                 f.ShowDialog()
+                f.Dispose()
                 ' ShowDialog blocks, so the grid reloads only after the dialog closes, however it
                 ' was closed.
                 Call PopulateDg(chkActive.Checked)
 
             Case "Update"
-                If dg.Rows.Count > 0 Then
+                If dg.Rows.Count > 0 AndAlso dg.ActiveRow IsNot Nothing Then
                     ' Reads the first cell by position, so the dataset's column order decides
                     ' which value becomes gMachineID.
                     gMachineID = CLng(dg.ActiveRow.Cells(0).Value)
                     Dim f As New frmMachine
                     f.ShowDialog()
+                    f.Dispose()
                     Call PopulateDg(chkActive.Checked)
                 Else
                     MsgBox("There is no record.", MsgBoxStyle.Exclamation, "No Record Selected")
@@ -52,6 +54,7 @@ Public Class frmMachinesView
         gMachineID = CLng(e.Row.Cells(0).Value)
         Dim f As New frmMachine
         f.ShowDialog()
+        f.Dispose()
         Call PopulateDg(chkActive.Checked)
     End Sub
 

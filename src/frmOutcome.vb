@@ -14,6 +14,9 @@ Public Class frmOutcome
         Else
             InsertOutcome(txtOutcome.Text, chkActive.Checked)
         End If
+        ' Closes only once the label reports the save; after a refused name or a failed save the
+        ' entry stays open to be corrected.
+        If lblMessage.Text = "" Then Exit Sub
         Me.Close()
     End Sub
 
@@ -74,7 +77,11 @@ Public Class frmOutcome
             '==============================================================================
             If ValidateOutcomeWhenInsert() = True Then
                 lngInsertedOutcomeID = OutcomeInsert(strOutcomeDescription, blnIsActive)
-                lblMessage.Text = "Outcome has been added."
+                If lngInsertedOutcomeID Then
+                    lblMessage.Text = "Outcome has been added."
+                Else
+                    MsgBox("Error inserting outcome")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error inserting outcome: " & ex.Message)
@@ -101,7 +108,11 @@ Public Class frmOutcome
             '==============================================================================
             If ValidateOutcomeWhenUpdate() = True Then
                 blnUpdateSuccess = OutcomeUpdate(gOutcomeID, strOutcomeDescription, blnIsActive)
-                lblMessage.Text = "Outcome has been updated."
+                If blnUpdateSuccess Then
+                    lblMessage.Text = "Outcome has been updated."
+                Else
+                    MsgBox("Error updating outcome")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error updating outcome: " & ex.Message)

@@ -31,13 +31,14 @@ Public Class frmOutcomesView
 
                 ' ShowDialog blocks, so the grid refresh below runs only after the dialog closes.
                 frmOutcomeDetails.ShowDialog()
+                frmOutcomeDetails.Dispose()
 
                 ' Populate outcome data grid
                 PopulateDg(chkActive.Checked)
 
             Case "Update"
 
-                If dg.Rows.Count > 0 Then
+                If dg.Rows.Count > 0 AndAlso dg.ActiveRow IsNot Nothing Then
                     ' Cell 0 is read as the outcome ID, so OutcomeID must stay the first column of
                     ' the dataset even though the grid hides it.
                     ApplicationVariables.gOutcomeID = Me.dg.ActiveRow.Cells(0).Value
@@ -45,6 +46,7 @@ Public Class frmOutcomesView
                     frmOutcomeUpdate = New frmOutcome
 
                     frmOutcomeUpdate.ShowDialog()
+                    frmOutcomeUpdate.Dispose()
 
                     ' Populate outcome data grid
                     PopulateDg(chkActive.Checked)
@@ -99,6 +101,7 @@ Public Class frmOutcomesView
         frmOutcomeUpdate = New frmOutcome
 
         frmOutcomeUpdate.ShowDialog()
+        frmOutcomeUpdate.Dispose()
 
         ' Populate outcome data grid
         PopulateDg(chkActive.Checked)

@@ -15,6 +15,7 @@ Public Class frmPatientAHI
             dgAHI.DataBind()
 
         Catch ex As Exception
+            MsgBox("Error populating AHI dg" & ex.Message)
         End Try
     End Sub
 

@@ -12,6 +12,7 @@ Public Class frmPatientBMI
             dgBMI.DataSource = patientBMIDataset
             dgBMI.DataBind()
         Catch ex As Exception
+            MsgBox("Error populating BMI dg" & ex.Message)
         End Try
     End Sub  'LoadDg
 

@@ -15,7 +15,7 @@ Public Class frmPatientBerlinPos
     End Sub
 
     ''' <summary>
-    ''' Any load error is swallowed and the grid keeps whatever it showed before.
+    ''' A load error is shown, and the grid keeps whatever it showed before.
     ''' </summary>
     Private Sub LoadDg()
         Try
@@ -27,7 +27,7 @@ Public Class frmPatientBerlinPos
 
 
         Catch ex As Exception
-
+            MsgBox("Error populating Berlin dg" & ex.Message)
         End Try
     End Sub
 

@@ -25,7 +25,7 @@ Public Class frmPatientESS
             Me.dgESS.DataSource = ds
             Me.dgESS.DataBind()
         Catch ex As Exception
-
+            MsgBox("Error populating ESS dg" & ex.Message)
         End Try
 
 

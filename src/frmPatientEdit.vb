@@ -68,8 +68,8 @@ Public Class frmPatientEdit
         Try
             ds = clsDatabaseFunctions.PatientStageGetDatasetByPatientID(ApplicationVariables.gPatientID)
             If ds.Tables(0).Rows.Count > 0 Then
-                CurrentStageDescription = ds.Tables(0).Rows(0)("StageDescription")
-                CurrentStageOutcome = ds.Tables(0).Rows(0)("OutcomeDescription")
+                CurrentStageDescription = ds.Tables(0).Rows(0)("StageDescription").ToString()
+                CurrentStageOutcome = ds.Tables(0).Rows(0)("OutcomeDescription").ToString()
             End If
         Catch ex As Exception
             MsgBox("SetPatientCurrentStageDetails : " & ex.Message)
@@ -233,8 +233,8 @@ Public Class frmPatientEdit
         Try
             blnResult = clsDatabaseFunctions.PatientInsert(strPatientFirstName, strPatientLastName, dPatientDOB, strPatientSex, decPatientWeight, dPatientReferralDate, longSiteID, dPatientSleepStudyDate, decPatientBMI, decPatientESS, decPatientBerlinPos, decPatientAHI, strPatientCurrentStage, strPatientCurrentStageOutcome, strPatientNotes, blnPatientIsActive, strPatientTherapyInfoSymptoms, strPatientTherapyInfoMachineName, strPatientTHerapyInfoMachineSerial, strPatientTherapyInfoMaskIssued, strPatientTherapyInfoChinstrap, strPatientTherapyInfoGeneralComment)
             If blnResult Then
-                ' The new ID is found by name, site and active flag, taking the first match. With
-                ' duplicate names this can be another patient's ID, and with no match it is 0.
+                ' The new ID is found by name, site and active flag, taking the newest match, the
+                ' one just added; with no match it is 0.
                 ' Only Update is enabled here; Remove and Therapy Info stay disabled until the
                 ' form is reopened.
                 ApplicationVariables.gPatientID = GetPatientID()
@@ -253,7 +253,7 @@ Public Class frmPatientEdit
 
         ds = clsDatabaseFunctions.PatientGetDataset(txtFirstName.Text, txtLastName.Text, "", "", cmbSite.Text, chkActive.Checked)
         If ds.Tables(0).Rows.Count > 0 Then
-            GetPatientID = ds.Tables(0).Rows(0)("PatientID")
+            GetPatientID = ds.Tables(0).Compute("MAX(PatientID)", "")
         End If
     End Function
 

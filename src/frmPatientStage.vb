@@ -59,7 +59,7 @@ Public Class frmPatientStage
 
     End Sub
     ''' <summary>
-    ''' Insert failures are shown only as messages; the dialog still closes with OK afterwards.
+    ''' Insert failures are shown as messages, and the dialog stays open.
     ''' </summary>
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click
         Dim lngPatientID As Long
@@ -77,14 +77,10 @@ Public Class frmPatientStage
         ' Insert patient stage
         Call InsertPatientStage(lngPatientID, CLng(cmbStage.Value), CDate(cmbDate.Value), CDate(cmbDueDate.Value), CLng(cmbOutcome.Value), txtNote.Text)
 
-        ' The OK result is set here and not on the button in the designer: Mono closes a dialog
-        ' as soon as its result is set, before this handler could cancel it.
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
-
     End Sub
 
     ''' <summary>
-    ''' Catches every error itself, so the caller cannot tell whether the row was written.
+    ''' Catches every error itself, and closes the dialog with OK only once the row is written.
     ''' </summary>
     Private Sub InsertPatientStage(ByVal lngPatientID As Long, ByVal lngStageID As Long, ByVal dDate As Date, ByVal dDueDate As Date, ByVal lngOutcomeID As Long, ByVal strNote As String)
 
@@ -97,6 +93,10 @@ Public Class frmPatientStage
             ' Validate Insert
             If blnInserted = False Then
                 MsgBox("Error inserting patient stage")
+            Else
+                ' The OK result is set here and not on the button in the designer: Mono closes a
+                ' dialog as soon as its result is set, before this handler could cancel it.
+                Me.DialogResult = System.Windows.Forms.DialogResult.OK
             End If
 
         Catch ex As Exception

@@ -40,7 +40,9 @@ Public Class frmPrivilegeView
                 ' ShowDialog blocks until the edit form closes, so the grid refresh below sees its
                 ' changes.
                 FormStaff.ShowDialog()
+                FormStaff.Dispose()
             Case "Update"
+                If dg.ActiveRow Is Nothing Then Exit Select
                 Dim intRow As Object = dg.ActiveRow.Cells(0).Value
                 Try
                     gPrivilegeID = CInt(intRow)
@@ -51,12 +53,14 @@ Public Class frmPrivilegeView
                 End Try
                 Dim FormStaff As New frmPrivilegeEdit()
                 FormStaff.ShowDialog()
+                FormStaff.Dispose()
             Case "Delete"
                 Dim msg As Object = MsgBox("Are you sure you want to delete Privileges?", vbOKCancel, "Deleting Privileges")
                 Select Case msg
                     Case vbOK
                         Dim xPrivileges As New DeKlaritPatientTracking.xPrivilegesDataSet
                         Dim xPrivilegesDataAdapter As New DeKlaritPatientTracking.xPrivilegesDataAdapter
+                        If dg.ActiveRow Is Nothing Then Exit Select
                         Dim intPrivilegeID As Object = dg.ActiveRow.Cells(0).Value
 
                         Try
@@ -66,6 +70,7 @@ Public Class frmPrivilegeView
                             xPrivileges.xPrivileges(0).Delete()
                             xPrivilegesDataAdapter.Update(xPrivileges)
                         Catch ex As Exception
+                            MsgBox("Remove operation cannot be completed : " & ex.Message)
                         End Try
                 End Select
             Case Else

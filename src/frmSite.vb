@@ -17,6 +17,9 @@ Public Class frmSite
             InsertSite(txtSite.Text, chkActive.Checked)
         End If
 
+        ' Closes only once the label reports the save; after a refused name or a failed save the
+        ' entry stays open to be corrected.
+        If lblMessage.Text = "" Then Exit Sub
         Me.Close()
 
     End Sub
@@ -72,7 +75,11 @@ Public Class frmSite
             If ValidateSiteWhenInsert() Then
                 Dim blnInserted As Boolean
                 blnInserted = clsDatabaseFunctions.SiteInsert(strSiteDescription, blnIsActive)
-                lblMessage.Text = "Site has been added."
+                If blnInserted Then
+                    lblMessage.Text = "Site has been added."
+                Else
+                    MsgBox("Error inserting site")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error inserting site: " & ex.Message)
@@ -93,7 +100,11 @@ Public Class frmSite
             If ValidateSiteWhenUpdate() Then
                 Dim blnUpdated As Boolean
                 blnUpdated = clsDatabaseFunctions.SiteUpdate(gSiteID, strSiteDescription, blnIsActive)
-                lblMessage.Text = "Site has been updated."
+                If blnUpdated Then
+                    lblMessage.Text = "Site has been updated."
+                Else
+                    MsgBox("Error updating site")
+                End If
             End If
         Catch ex As Exception
             MsgBox("Error updating site: " & ex.Message)

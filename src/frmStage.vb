@@ -11,8 +11,9 @@ Public Class frmStage
         Else
             InsertStage(Me.txtStage.Text, Me.chkActive.Checked)
         End If
-        ' The form closes on both paths, even when a validation message was shown and nothing was
-        ' saved.
+        ' The form closes only once the label reports the save; after a validation message or a
+        ' failed save it stays open with what was typed.
+        If Me.lblMessage.Text = "" Then Exit Sub
         Me.Close()
     End Sub
 
@@ -57,7 +58,11 @@ Public Class frmStage
                 MsgBox("Please enter a different stage name.")
             ElseIf ValidateStageWhenInsert() = True Then
                 blnSuccess = clsDatabaseFunctions.StageInsert(strStageDescription, blnIsActive)
-                Me.lblMessage.Text = "Stage has been added."
+                If blnSuccess Then
+                    Me.lblMessage.Text = "Stage has been added."
+                Else
+                    MsgBox("Error inserting stage")
+                End If
             End If
         Catch objException As Exception
             MsgBox("Error inserting stage: " & objException.Message)
@@ -73,7 +78,11 @@ Public Class frmStage
                 MsgBox("Please enter a different stage name.")
             ElseIf ValidateStageWhenUpdate() = True Then
                 blnSuccess = clsDatabaseFunctions.StageUpdate(ApplicationVariables.gStageID, strStageDescription, blnIsActive)
-                Me.lblMessage.Text = "Stage has been updated."
+                If blnSuccess Then
+                    Me.lblMessage.Text = "Stage has been updated."
+                Else
+                    MsgBox("Error updating stage")
+                End If
             End If
         Catch objException As Exception
             MsgBox("Error updating stage: " & objException.Message)

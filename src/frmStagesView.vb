@@ -18,7 +18,7 @@ Public Class frmStagesView
                 ' losing the search.
                 PopulateDg(txtStage.Text, chkActive.Checked)
             Case "Update"
-                If dg.Rows.Count > 0 Then
+                If dg.Rows.Count > 0 AndAlso dg.ActiveRow IsNot Nothing Then
                     ' Cells(0) is taken as the stage ID, so StageID must stay the first column of
                     ' the dataset.
                     gStageID = dg.ActiveRow.Cells(0).Value

@@ -36,6 +36,8 @@ Friend Module mdlLogging
             blnComplete = True
         Catch ex As System.Exception
             blnComplete = False
+            ' The row could not be written, so the description goes to the log file instead.
+            Call WriteLogFile(strDescription)
         Finally
             DS.Dispose()
             tran.Dispose()

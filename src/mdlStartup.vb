@@ -59,7 +59,7 @@ Friend Module mdlStartUp
 
         '---------------------------------------------------------------------------
 
-        strState = "Western Australia,South Australia,Victoria,New South Wales,Queensland,Nothern Territory,Tasmania"
+        strState = "Western Australia,South Australia,Victoria,New South Wales,Queensland,Northern Territory,Tasmania"
         stateList = Split(strState, ",")
 
         For i As Integer = 0 To stateList.Length - 1

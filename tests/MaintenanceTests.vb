@@ -230,6 +230,7 @@ Public Class MaintenanceTests
                     Sub(f)
                         Ui.OnMessageBox("OK", AddressOf seen.Add)
                         SaveText(f.txtSite, Tag & "a", f.btnSaveExit)
+                        f.btnExit.PerformClick()
                     End Sub)
                 ClickItem(page, "Insert")
                 ClickRow(page.dg, Tag & "b")
@@ -237,6 +238,7 @@ Public Class MaintenanceTests
                     Sub(f)
                         Ui.OnMessageBox("OK", AddressOf seen.Add)
                         SaveText(f.txtSite, Tag & "a", f.btnSaveExit)
+                        f.btnExit.PerformClick()
                     End Sub)
                 ClickItem(page, "Update")
                 ' Saved under its own unchanged name, a site is not taken for a duplicate.
@@ -253,6 +255,92 @@ Public Class MaintenanceTests
         Assert.Equal(1, Count(clsDatabaseFunctions.SiteGetDatasetBySiteDescription(Tag & "a")))
         Assert.Equal(0, Count(clsDatabaseFunctions.SiteGetDataset(Tag & "b", True)))
         Assert.Equal(1, Count(clsDatabaseFunctions.SiteGetDataset(Tag & "b", False)))
+    End Sub
+
+    <Fact>
+    Public Sub Rule_LookupDialogs_StayOpenWithTheNameTyped_AfterARefusal_AndSaveItOnceCorrected()
+        Dim kept As New List(Of String), seen As New List(Of String)
+        Assert.True(clsDatabaseFunctions.SiteInsert(Tag & "dup", True) And clsDatabaseFunctions.StageInsert(Tag & "dup", True) And
+            clsDatabaseFunctions.OutcomeInsert(Tag & "dup", True) And clsDatabaseFunctions.MachineInsert(Tag & "dup", True) And
+            clsDatabaseFunctions.HumidifierInsert(Tag & "dup", True))
+        RefusedThenSaved(Of frmSitesView, frmSite)("Site", "txtSite", seen, kept)
+        RefusedThenSaved(Of frmStagesView, frmStage)("Stage", "txtStage", seen, kept)
+        RefusedThenSaved(Of frmOutcomesView, frmOutcome)("Outcome", "txtOutcome", seen, kept)
+        RefusedThenSaved(Of frmMachinesView, frmMachine)("Machine", "txtMachine", seen, kept)
+        RefusedThenSaved(Of frmHumidifiersView, frmHumidifier)("Humidifier", "txtHumidifier", seen, kept)
+
+        Assert.Equal({"Please enter a different site name.", "Please enter a different stage name.", "Please enter a different outcome name.",
+            "Please enter a different machine name.", "Please enter a different humidifier name."}, seen)
+        Assert.Equal(Enumerable.Repeat(Tag & "dup", 5), kept)
+        Assert.Equal({1, 1, 1, 1, 1}, {Count(clsDatabaseFunctions.SiteGetDatasetBySiteDescription(Tag & "fixed")),
+            Count(clsDatabaseFunctions.StageGetDatasetByStageDescription(Tag & "fixed")), Count(clsDatabaseFunctions.OutcomeGetDatasetByOutcomeName(Tag & "fixed")),
+            Count(clsDatabaseFunctions.MachineGetDatasetByMachineName(Tag & "fixed")), Count(clsDatabaseFunctions.HumidifierGetDatasetByHumidifierName(Tag & "fixed"))})
+    End Sub
+
+    ''' <summary>On the page's Insert dialog, saves the name another row has; if the dialog is still
+    ''' open after the message, notes the name it holds and saves a corrected one.</summary>
+    Private Sub RefusedThenSaved(Of TPage As Form, TDialog As Form)(ByVal key As String, ByVal box As String, ByVal seen As List(Of String), ByVal kept As List(Of String))
+        Dim find As Func(Of Form, String, Control) = Function(f, name) f.Controls.Find(name, True).Single()
+        OnPage(Of TPage)(key,
+            Sub(page)
+                Ui.OnDialog(Of TDialog)(
+                    Sub(f)
+                        Ui.OnMessageBox("OK", AddressOf seen.Add)
+                        SaveText(find(f, box), Tag & "dup", find(f, "btnSaveExit"))
+                        Ui.OnDialog(Of TDialog)(
+                            Sub(again)
+                                kept.Add(find(again, box).Text)
+                                SaveText(find(again, box), Tag & "fixed", find(again, "btnSaveExit"))
+                            End Sub)
+                    End Sub)
+                ClickItem(page, "Insert")
+                Ui.StopWaiting()
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Rule_UpdateAndDelete_WithNoActiveRow_OpenNothing_AndTheLookupPagesSayThereIsNoRecord()
+        Dim seen As New List(Of String)
+        Assert.True(clsDatabaseFunctions.StageInsert(Tag & "s", True) And clsDatabaseFunctions.OutcomeInsert(Tag & "o", True) And
+            clsDatabaseFunctions.MachineInsert(Tag & "m", True) And clsDatabaseFunctions.HumidifierInsert(Tag & "h", True) And
+            clsDatabaseFunctions.AddressTypeInsert(Tag & "a", True) And clsDatabaseFunctions.AttachmentInsert(Tag & "f", 0, 0) And
+            clsDatabaseFunctions.PrivilegeInsert(1, Tag & "p"))
+        gAttachmentForiegnID = 0
+        ' The lookup pages answer Update with a message; the others do nothing, for Delete too
+        ' where the page shows it.
+        For Each key As String In {"Stage", "Outcome", "Machine", "Humidifier", "Address Type", "Attachment", "Privileges"}
+            OnPage(Of Form)(key,
+                Sub(page)
+                    Dim grid As DataGridView = page.Controls.Find("dg", True).OfType(Of DataGridView)().Single()
+                    Assert.NotEqual(0, grid.Rows.Count)
+                    grid.CurrentCell = Nothing
+                    Ui.OnMessageBox("OK", AddressOf seen.Add)
+                    ClickItem(page, "Update")
+                    If key = "Attachment" Then ClickItem(page, "Delete")
+                    Ui.StopWaiting()
+                End Sub)
+        Next
+
+        Assert.Equal(Enumerable.Repeat("There is no record.", 4).Concat({"Are you sure you want to delete Attachment?"}), seen)
+    End Sub
+
+    <Fact>
+    Public Sub Rule_DeleteOfAnAttachmentAnotherUserRemoved_SaysItCannotBeCompleted()
+        Dim seen As New List(Of String)
+        gAttachmentForiegnID = 0
+        Assert.True(clsDatabaseFunctions.AttachmentInsert(Tag & "gone", 0, 0))
+        OnPage(Of frmAttachmentView)("Attachment",
+            Sub(page)
+                ClickRow(page.dg, Tag & "gone", 2)
+                Sql("DELETE FROM xAttachment WHERE AttachmentFileName = @p0", Tag & "gone")
+                Ui.OnMessageBox("OK", AddressOf seen.Add)
+                Ui.OnMessageBox("OK", AddressOf seen.Add)
+                ClickItem(page, "Delete")
+                Ui.StopWaiting()
+            End Sub)
+
+        Assert.Equal(2, seen.Count)
+        Assert.StartsWith("Remove operation cannot be completed : ", seen(1))
     End Sub
 
     <Fact>
@@ -273,12 +361,25 @@ Public Class MaintenanceTests
     Public Sub Rule_AttachmentFile_IsCopiedIntoTheDocumentFolder_UnderTheContactsNumber()
         Dim source As String = NewFile()
         Dim contact As Integer = New Random().Next(100000, 999999)
+        Dim seen As New List(Of String), open As Boolean
+        clsDatabaseFunctions.AttachmentTypeInsert(Tag & "t")
         gContactID = contact
         Try
             OnPage(Of frmAttachmentView)("Attachment",
                 Sub(page)
-                    Ui.OnDialog(Of frmAttachmentEdit)(Sub(f) SaveText(f.txtFileName, source, f.btnSaveExit))
-                    ClickItem(page, "Insert")
+                    ' The same file twice: the second copy would overwrite the first, so it is refused.
+                    For i As Integer = 1 To 2
+                        Ui.OnDialog(Of frmAttachmentEdit)(
+                            Sub(f)
+                                f.cmdType.Text = Tag & "t"
+                                Ui.OnMessageBox("OK", AddressOf seen.Add)
+                                SaveText(f.txtFileName, source, f.btnSaveExit)
+                                open = f.Visible
+                                If open Then f.btnExit.PerformClick()
+                            End Sub)
+                        ClickItem(page, "Insert")
+                        Ui.StopWaiting()
+                    Next
                 End Sub)
         Finally
             gContactID = 0
@@ -289,6 +390,9 @@ Public Class MaintenanceTests
         Assert.True(File.Exists(copy))
         Assert.Equal(File.ReadAllText(source), File.ReadAllText(copy))
         Assert.Equal(folder & "\" & contact & "\" & Path.GetFileName(source), CStr(Stored(contact, source)("AttachmentFileName")))
+        Assert.Equal(1, Count(clsDatabaseFunctions.AttachmentGetDataset(contact)))
+        Assert.Single(seen)
+        Assert.True(open)
         File.Delete(copy)
     End Sub
 

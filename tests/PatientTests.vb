@@ -123,6 +123,41 @@ Public Class PatientTests
     End Sub
 
     <Fact>
+    Public Sub Rule_NewPatient_NamedLikeAnotherAtTheSameSite_GetsTheStageAddedAfterItsSave()
+        Dim site As String = NewSite(), twin As Long = NewPatient(site), stage As String = U("Stage"), outcome As String = U("Outcome")
+        Dim first As String = CStr(One(PatientGetDatasetByPatientID(twin))("PatientFirstName"))
+        Assert.True(StageInsert(stage, True) And OutcomeInsert(outcome, True))
+
+        OnPage(Of frmPatientsView)("Patient",
+            Sub(page)
+                Ui.OnDialog(Of frmPatientEdit)(
+                    Sub(f)
+                        f.txtFirstName.Text = first
+                        f.txtLastName.Text = "Last"
+                        f.cmbSite.Text = site
+                        For Each box As Control In {f.txtWeight, f.txtBMI, f.txtESS, f.txtBerlinPos, f.txtAHI}
+                            box.Text = "1"
+                        Next
+                        f.btnSaveExit.PerformClick()
+                        Ui.OnDialog(Of frmPatientStage)(
+                            Sub(s)
+                                s.cmbStage.Text = stage
+                                s.cmbOutcome.Text = outcome
+                                s.btnSaveExit.PerformClick()
+                            End Sub)
+                        f.btnUpdateStage.PerformClick()
+                        f.btnExit.PerformClick()
+                    End Sub)
+                ClickItem(page, "Insert")
+            End Sub)
+
+        Dim added As Long = Ids(PatientGetDataset(first, "Last", "", "", site, True)).Max()
+        Assert.NotEqual(twin, added)
+        Assert.Equal(0, Count(PatientStageGetDatasetByPatientID(twin)))
+        Assert.Equal(stage, One(PatientStageGetDatasetByPatientID(added))("StageDescription"))
+    End Sub
+
+    <Fact>
     Public Sub Job3_EditedPatient_LoadsEveryField_AndOnlyAChangedScoreGoesToItsHistory()
         Dim site As String = NewSite(), id As Long = NewPatient(site)
         Dim loaded As Object() = Nothing
@@ -298,6 +333,27 @@ Public Class PatientTests
     End Sub
 
     <Fact>
+    Public Sub Rule_NewestStageWithNoOutcomeOnRecord_IsMadeCurrentWithABlankOutcome()
+        Dim id As Long = NewPatient(), newest As String = U("Stage"), older As String = U("Stage"), outcome As String = U("Outcome")
+        Assert.True(StageInsert(newest, True) And StageInsert(older, True) And OutcomeInsert(outcome, True))
+        Assert.True(PatientStageInsert(id, CLng(One(StageGetDatasetByStageDescription(older))(0)), Today.AddDays(-30), Today, CLng(One(OutcomeGetDatasetByOutcomeName(outcome))(0)), "") And
+            PatientStageInsert(id, CLng(One(StageGetDatasetByStageDescription(newest))(0)), Today, Today, 0, ""))
+        Dim seen As New List(Of String)
+
+        OnPatientEdit(id,
+            Sub(f)
+                Ui.OnMessageBox("OK", AddressOf seen.Add)
+                Ui.OnDialog(Of frmPatientStage)(Sub(s) s.btnExit.PerformClick())
+                f.btnUpdateStage.PerformClick()
+                Ui.StopWaiting()
+            End Sub)
+
+        Assert.Empty(seen)
+        Dim row As DataRow = One(PatientGetDatasetByPatientID(id))
+        Assert.Equal({newest, ""}, {CStr(row("PatientCurrentStage")), CStr(row("PatientCurrentStageOutcome"))})
+    End Sub
+
+    <Fact>
     Public Sub Job5_TrialVisits_TheAddRowInsertsAVisit_ThatAnEditThenUpdates_AndTheSummaryIsSaved()
         Dim site As String = NewSite(), id As Long = NewPatient(site), machine As Long = NewMachine(), humidifier As String = U("Hum")
         Dim machineName As String = CStr(One(MachineGetDatasetByMachineID(machine))("MachineName"))
@@ -342,6 +398,21 @@ Public Class PatientTests
         Dim visits As DataRowCollection = PatientTherapyInfoGetDatasetByPatientID(id).Tables(0).Rows
         Assert.Equal(2, visits.Count)
         Assert.Equal(New Object() {addedID, "Pillows 2", machine, humidifierID}, {visits(1)("PatientTherapyInfoID"), visits(1)("PatientTherapyMask"), visits(1)("MachineID"), visits(1)("HumidifierID")})
+    End Sub
+
+    <Fact>
+    Public Sub Rule_TrialSummary_LoadsEveryStoredField_WhenOneOfThemIsEmptyOnRecord()
+        Dim id As Long = NewPatient()
+        Assert.True(PatientTherapyInfoSymptomsUpdate(id, "snores", "", "SN1", "Full face", "Strap", "ok"))
+        Sql("UPDATE ptPatient SET PatientTherapyInfoSymptoms = NULL WHERE PatientID = @p0", id)
+        Dim seen As New List(Of String), summary As String() = Nothing
+
+        Ui.OnMessageBox("OK", AddressOf seen.Add)
+        OnTrial(id, Sub(t) summary = {t.txtSymptoms.Text, t.txtMachineSerialNo.Text, t.txtMaskIssued.Text, t.txtChinstrap.Text, t.txtGeneralComment.Text})
+        Ui.StopWaiting()
+
+        Assert.Empty(seen)
+        Assert.Equal({"", "SN1", "Full face", "Strap", "ok"}, summary)
     End Sub
 
     <Fact>

@@ -52,6 +52,21 @@ Friend Module TestData
         Return CLng(One(PatientGetDataset(first, "", "", "", site, active))("PatientID"))
     End Function
 
+    ''' <summary>
+    ''' Runs a statement on the database directly, as another user's change or stored data would
+    ''' come; the values are @p0, @p1, ...
+    ''' </summary>
+    Public Sub Sql(ByVal text As String, ByVal ParamArray values() As Object)
+        Using conn As New MySqlConnector.MySqlConnection(DeKlaritPatientTracking.Configuration.ConnectionString)
+            conn.Open()
+            Dim cmd As New MySqlConnector.MySqlCommand(text, conn)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
     Public Function NewMachine() As Long
         Dim name As String = U("Machine")
         Assert.True(MachineInsert(name, True))
