@@ -1,8 +1,3 @@
-Imports ptt = DeKlarit.PatientTrackingBusinessObjects
-Imports pttl = DeKlarit.PatientTrackingUILayer
-Imports pttcmn = DeKlarit.PatientTracking.Common
-Imports Deklarit.Resources
-
 Public Class frmAddressTypeView
 
 

@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports DeKlarit.Practices.CompositeUI.UIElements.WinForms
-Imports DeKlarit.Resources
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinGrid
 Imports System.Data.SqlClient

@@ -1,5 +1,3 @@
-Imports PatientTrackingBusinessFramework
-
 Public Class frmHumidifier
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click

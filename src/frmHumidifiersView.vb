@@ -1,9 +1,7 @@
 Imports System.Data
 Imports System.Data.SqlClient
-Imports DeKlaritPatientTrackingBusinessFramework
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinExplorerBar
-Imports DeKlarit.Resources.ResourceAccess
 Imports Infragistics.Win
 
 

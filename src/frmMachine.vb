@@ -1,5 +1,3 @@
-Imports DeKlaritPatientTrackingBusinessFramework
-
 Public Class frmMachine
 
     Private Sub btnSaveExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveExit.Click

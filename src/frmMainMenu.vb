@@ -1,4 +1,3 @@
-Imports DeKlaritPatientTrackingBusinessFramework.clsBusinessFramework
 Imports System.ServiceProcess
 
 Public Class frmMainMenu

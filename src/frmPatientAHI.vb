@@ -1,5 +1,4 @@
 Imports clsDatabaseFunctions
-Imports DeKlarit.Practices.CompositeUI
 Imports Infragistics.Win.UltraWinGrid
 
 Public Class frmPatientAHI

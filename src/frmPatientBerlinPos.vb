@@ -1,6 +1,6 @@
-Imports ADMOSDSRV.clsDatabaseFunctions
+Imports clsDatabaseFunctions
 Imports Infragistics.Win.UltraWinGrid
-Imports DeKlaritPatientTrackingBusinessFramework.ApplicationVariables
+Imports ApplicationVariables
 Public Class frmPatientBerlinPos
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click

@@ -1,4 +1,3 @@
-Imports DeKlaritPatientTrackingBusinessFramework
 Imports Infragistics.Excel
 Imports Infragistics.Win.UltraWinGrid.ExcelExport
 
