@@ -20,10 +20,10 @@ Friend Module ApplicationVariables
     Public gPrivilegeID As Integer
     Public gDefaultID As Integer
     Public gAttachmentTypeID As Integer
-    Public gAttachmentForiegnID As Integer
+    Public gAttachmentForeignID As Integer
     Public gAttachmentID As Integer
 
-    Public gstrSavePath As String
+    Public gstrSavePathKey As String
 
     Public gConfigurationKey As String
 

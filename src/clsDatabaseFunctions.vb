@@ -29,13 +29,13 @@ Public Class clsDatabaseFunctions
     ''' Insert pattern used throughout: add a row to a fresh dataset, send it with Update, then
     ''' Commit. The Finally block disposes on every path, the early Return True included.
     ''' </summary>
-    Public Shared Function ConfigurationInsert(ByVal strKey As String, ByVal txtValue As String, ByVal txtPC As String) As Boolean
+    Public Shared Function ConfigurationInsert(ByVal strKey As String, ByVal strValue As String, ByVal strPC As String) As Boolean
         Dim tnsLocal As New DeklaritTransaction()
         Dim odtLocal As New DeKlaritPatientTracking.xConfigurationsDataSet()
         Dim dtaLocal As New DeKlaritPatientTracking.xConfigurationsDataAdapter()
 
         Try
-            odtLocal.xConfigurations.AddxConfigurationsRow(strKey, txtValue, txtPC)
+            odtLocal.xConfigurations.AddxConfigurationsRow(strKey, strValue, strPC)
 
             dtaLocal.Update(odtLocal)
             ' Commit follows Update, so it is reached only when Update did not throw.
@@ -437,14 +437,14 @@ Public Class clsDatabaseFunctions
     ''' convert in any letter case, and numeric text converts with zero as False. Any other text
     ''' throws inside the Try, so the call returns False and nothing is written.
     ''' </summary>
-    Public Shared Function AddressTypeUpdateStatus(ByVal intTypeID As Integer, ByVal blnIsActive As String) As Boolean
+    Public Shared Function AddressTypeUpdateStatus(ByVal intTypeID As Integer, ByVal strShow As String) As Boolean
         Dim tnsLocal As New DeklaritTransaction
         Dim odtLocal As New DeKlaritPatientTracking.xAddressTypesDataSet
         Dim dtaLocal As New DeKlaritPatientTracking.xAddressTypesDataAdapter
 
         Try
             dtaLocal.Fill(odtLocal, intTypeID)
-            odtLocal.xAddressTypes(0).AddressTypeShow = blnIsActive
+            odtLocal.xAddressTypes(0).AddressTypeShow = strShow
             dtaLocal.Update(odtLocal)
             tnsLocal.Commit()
 
@@ -766,13 +766,13 @@ Public Class clsDatabaseFunctions
 
 #Region " DTO SQL Address "
 
-    Public Shared Function AddressGetDataset(ByVal intCoID As String) As DataSet
+    Public Shared Function AddressGetDataset(ByVal strCoID As String) As DataSet
         Dim dstLocal As New DeKlaritPatientTracking.vwAddressDataSet
         Dim dtaLocal As New DeKlaritPatientTracking.vwAddressDataAdapter
 
         ' The company ID arrives as a String. CInt raises for text that is not numeric, and with
         ' no Try here the exception reaches the caller.
-        dtaLocal.Fill(dstLocal, CInt(intCoID))
+        dtaLocal.Fill(dstLocal, CInt(strCoID))
 
         Return dstLocal
     End Function
@@ -802,14 +802,14 @@ Public Class clsDatabaseFunctions
     ''' <summary>
     ''' The company ID is rewritten too, so this call can move an address to another company.
     ''' </summary>
-    Public Shared Function AddressUpdate(ByVal intAddressD As Integer, ByVal strLine1 As String, ByVal strLine2 As String, ByVal intTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, _
+    Public Shared Function AddressUpdate(ByVal intAddressID As Integer, ByVal strLine1 As String, ByVal strLine2 As String, ByVal intTypeID As Integer, ByVal intSuburbID As Integer, ByVal intStateID As Integer, _
                 ByVal intPostcodeID As Integer, ByVal intCountryID As Integer, ByVal intCoID As Integer) As Boolean
         Dim tnsLocal As New DeklaritTransaction
         Dim odtLocal As New DeKlaritPatientTracking.xAddressesDataSet
         Dim dtaLocal As New DeKlaritPatientTracking.xAddressesDataAdapter
 
         Try
-            dtaLocal.Fill(odtLocal, intAddressD)
+            dtaLocal.Fill(odtLocal, intAddressID)
             odtLocal.xAddresses(0).AddressLine1 = strLine1
             odtLocal.xAddresses(0).AddressLine2 = strLine2
             odtLocal.xAddresses(0).SuburbID = intSuburbID
@@ -1037,7 +1037,7 @@ Public Class clsDatabaseFunctions
 
 #Region " DTO SQL Contact "
 
-    Public Shared Function ContactGetDataset(ByVal intCoID As String, ByVal strCode As String, ByVal strFirstName As String, ByVal strLastName As String) As DataSet
+    Public Shared Function ContactGetDataset(ByVal strCoID As String, ByVal strCode As String, ByVal strFirstName As String, ByVal strLastName As String) As DataSet
         Dim dstLocal As New DeKlaritPatientTracking.vwContactsDataSet
         Dim dtaLocal As New DeKlaritPatientTracking.vwContactsDataAdapter
 
@@ -1046,26 +1046,26 @@ Public Class clsDatabaseFunctions
         Return dstLocal
     End Function
 
-    Public Shared Function ContactForCompanyGetDataset(ByVal intCoID As String) As DataSet
+    Public Shared Function ContactForCompanyGetDataset(ByVal strCoID As String) As DataSet
         Dim dstLocal As New DeKlaritPatientTracking.vwcContactsDataSet
         Dim dtaLocal As New DeKlaritPatientTracking.vwcContactsDataAdapter
 
         ' The company ID arrives as a String. CLng raises for non-numeric text, and the exception
         ' reaches the caller because there is no Try.
-        dtaLocal.Fill(dstLocal, CLng(intCoID))
+        dtaLocal.Fill(dstLocal, CLng(strCoID))
 
         Return dstLocal
     End Function
 
     Public Shared Function ContactInsert(ByVal strCode As String, ByVal strPosition As String, ByVal strFirstName As String, ByVal strLastName As String, ByVal strInitials As String, _
-                ByVal strPhone1 As String, ByVal strphone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, _
+                ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, _
                 ByVal blnIsActive As Boolean, ByVal intSaluteID As Integer, ByVal intCoID As Integer, ByVal intDepartmentID As Integer, ByVal bytePicture() As Byte) As Boolean
         Dim tnsLocal As New DeklaritTransaction
         Dim odtLocal As New DeKlaritPatientTracking.xContactsDataSet
         Dim dtaLocal As New DeKlaritPatientTracking.xContactsDataAdapter
 
         Try
-            odtLocal.xContacts.AddxContactsRow(strCode, strPosition, strFirstName, strLastName, strInitials, strPhone1, strphone2, strMobile, strFax, strEmail, strNote, _
+            odtLocal.xContacts.AddxContactsRow(strCode, strPosition, strFirstName, strLastName, strInitials, strPhone1, strPhone2, strMobile, strFax, strEmail, strNote, _
                 blnIsActive, intSaluteID, intCoID, intDepartmentID, bytePicture)
             dtaLocal.Update(odtLocal)
             tnsLocal.Commit()
@@ -1081,7 +1081,7 @@ Public Class clsDatabaseFunctions
     End Function
 
     Public Shared Function ContactUpdate(ByVal intContactID As Integer, ByVal strCode As String, ByVal strPosition As String, ByVal strFirstName As String, ByVal strLastName As String, ByVal strInitials As String, _
-        ByVal strPhone1 As String, ByVal strphone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, _
+        ByVal strPhone1 As String, ByVal strPhone2 As String, ByVal strMobile As String, ByVal strFax As String, ByVal strEmail As String, ByVal strNote As String, _
         ByVal blnIsActive As Boolean, ByVal intSaluteID As Integer, ByVal intCoID As Integer, ByVal intDepartmentID As Integer, ByVal bytePicture() As Byte) As Boolean
         Dim tnsLocal As New DeklaritTransaction
         Dim odtLocal As New DeKlaritPatientTracking.xContactsDataSet
@@ -1095,7 +1095,7 @@ Public Class clsDatabaseFunctions
             odtLocal.xContacts(0).ContactLastName = strLastName
             odtLocal.xContacts(0).ContactInitials = strInitials
             odtLocal.xContacts(0).ContactPhone1 = strPhone1
-            odtLocal.xContacts(0).ContactPhone2 = strphone2
+            odtLocal.xContacts(0).ContactPhone2 = strPhone2
             odtLocal.xContacts(0).ContactMobile = strMobile
             odtLocal.xContacts(0).ContactFax = strFax
             odtLocal.xContacts(0).ContactEmail = strEmail
@@ -1383,7 +1383,7 @@ Public Class clsDatabaseFunctions
 
 #Region " DTO SQL Attachment "
 
-    Public Shared Function AttachmentGetDataset(ByVal intAttachmentID As Integer) As DataSet
+    Public Shared Function AttachmentGetDataset(ByVal intForeignID As Integer) As DataSet
         Dim dtaLocal As vwAttachmentDataAdapter
         Dim dstLocal As DataSet
 
@@ -1392,7 +1392,7 @@ Public Class clsDatabaseFunctions
             dstLocal = New vwAttachmentDataSet
 
             dtaLocal = New vwAttachmentDataAdapter
-            dtaLocal.Fill(dstLocal, intAttachmentID)
+            dtaLocal.Fill(dstLocal, intForeignID)
 
 
         Catch ex As Exception
@@ -2004,13 +2004,13 @@ Public Class clsDatabaseFunctions
     ''' The row is marked deleted in the local dataset and removed from the database by Update. An
     ''' unknown ID fails at row 0 and returns False with nothing deleted.
     ''' </summary>
-    Public Shared Function PatientStageDelete(ByVal intPatientStageID As Long) As Boolean
+    Public Shared Function PatientStageDelete(ByVal longPatientStageID As Long) As Boolean
         Dim tnsLocal As New DeklaritTransaction
         Dim odtLocal As New ptPatientStageDataSet
         Dim dtaLocal As New ptPatientStageDataAdapter
 
         Try
-            dtaLocal.Fill(odtLocal, intPatientStageID)
+            dtaLocal.Fill(odtLocal, longPatientStageID)
             ' Delete only marks the row. The database row is removed by the Update that follows,
             ' so removing that call leaves the record in place.
             odtLocal.ptPatientStage(0).Delete()

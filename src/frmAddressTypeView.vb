@@ -27,7 +27,7 @@ Public Class frmAddressTypeView
 
 #Region "Form Events"
 
-    Private Sub frmAttachmentTypeView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddressTypeView_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         PopulateDG("")
 
@@ -45,7 +45,7 @@ Public Class frmAddressTypeView
 
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
 
-        Dim val
+        Dim ActiveId
         ' Dispatch matches the item's Text, not its Key, so renaming a panel item's caption stops
         ' its action.
         Select Case e.Item.Text
@@ -57,10 +57,10 @@ Public Class frmAddressTypeView
 
             Case "Update"
                 If dg.ActiveRow Is Nothing Then Exit Select
-                val = dg.ActiveRow.Cells(0).Value
+                ActiveId = dg.ActiveRow.Cells(0).Value
                 Try
                     ' A value that will not convert falls back to 0, the same ID Insert uses.
-                    gAddressTypeID = CInt(val)
+                    gAddressTypeID = CInt(ActiveId)
                 Catch ex As Exception
                     gAddressTypeID = 0
                 End Try
@@ -72,9 +72,9 @@ Public Class frmAddressTypeView
                 Select Case msgRes
                     Case MsgBoxResult.Ok
                         If dg.ActiveRow Is Nothing Then Exit Select
-                        val = dg.ActiveRow.Cells(0).Value
+                        ActiveId = dg.ActiveRow.Cells(0).Value
                         Try
-                            If Not clsDatabaseFunctions.AddressTypeUpdateStatus(CInt(val), CStr(False)) Then MsgBox("Remove operation cannot be completed")
+                            If Not clsDatabaseFunctions.AddressTypeUpdateStatus(CInt(ActiveId), CStr(False)) Then MsgBox("Remove operation cannot be completed")
                         Catch ex As Exception
                             MsgBox("Remove operation cannot be completed : " & ex.Message)
                         End Try

@@ -106,8 +106,8 @@ Public Class frmAttachmentEdit
         Try
             astrSplit = Split(txtFileName.Text, Path.DirectorySeparatorChar)
 
-            dsDefault = clsDatabaseFunctions.DefaultGetDataset(gstrSavePath)
-            ' Reads the third column of the first default row for gstrSavePath. If no row comes
+            dsDefault = clsDatabaseFunctions.DefaultGetDataset(gstrSavePathKey)
+            ' Reads the third column of the first default row for gstrSavePathKey. If no row comes
             ' back, this throws, and the error is passed on to the save, which then stores nothing.
             strFinalDestination = CType(dsDefault.Tables(0).Rows(0).Item(2), String)
 
@@ -169,12 +169,12 @@ Public Class frmAttachmentEdit
             ' A gAttachmentID of 0 inserts a new row, and anything else updates that row. Both
             ' paths link the attachment to gContactID.
             If gAttachmentID = 0 Then
-                gAttachmentForiegnID = gContactID
+                gAttachmentForeignID = gContactID
 
-                clsDatabaseFunctions.AttachmentInsert(strFilePath, Me.cmdType.Value, gAttachmentForiegnID)
+                clsDatabaseFunctions.AttachmentInsert(strFilePath, Me.cmdType.Value, gAttachmentForeignID)
             Else
-                gAttachmentForiegnID = gContactID
-                clsDatabaseFunctions.AttachmentUpdate(gAttachmentID, strFilePath, Me.cmdType.Value, gAttachmentForiegnID)
+                gAttachmentForeignID = gContactID
+                clsDatabaseFunctions.AttachmentUpdate(gAttachmentID, strFilePath, Me.cmdType.Value, gAttachmentForeignID)
 
             End If
 

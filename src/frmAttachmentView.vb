@@ -13,11 +13,11 @@ Public Class frmAttachmentView
     End Sub
 
     Private Sub frmAttachmentView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        PopulateDG(gAttachmentForiegnID)
+        PopulateDG(gAttachmentForeignID)
     End Sub
 
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        PopulateDG(gAttachmentForiegnID)
+        PopulateDG(gAttachmentForeignID)
     End Sub
 
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
@@ -80,7 +80,7 @@ Public Class frmAttachmentView
 
         ' Runs after every item. ShowDialog blocks, so the grid reloads only once the edit dialog
         ' has closed or the delete has finished.
-        PopulateDG(gAttachmentForiegnID)
+        PopulateDG(gAttachmentForeignID)
 
     End Sub
 End Class

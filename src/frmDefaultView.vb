@@ -41,8 +41,8 @@ Public Class frmDefaultView
                 DefaultEdit.ShowDialog()
                 DefaultEdit.Dispose()
             Case "Delete"
-                Dim x = MsgBox("Are you sure you want to delete Defaults?", MsgBoxStyle.OkCancel, "Deleting Defaults")
-                Select Case x
+                Dim msgRes = MsgBox("Are you sure you want to delete Defaults?", MsgBoxStyle.OkCancel, "Deleting Defaults")
+                Select Case msgRes
                     Case MsgBoxResult.Ok
                         Dim Ds As New DeKlaritPatientTracking.xDefaultsDataSet
                         Dim DA As New DeKlaritPatientTracking.xDefaultsDataAdapter

@@ -11,9 +11,9 @@ Public Class frmMainMenu
     ''' </summary>
     Dim frm As Form
 
-    Private Sub frmMainParent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmMainMenu_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        ' Runs before the first screen opens so the seeded lookup rows and gstrSavePath exist when
+        ' Runs before the first screen opens so the seeded lookup rows and gstrSavePathKey exist when
         ' the patient view loads.
         LoadProgramDefaults()
 
@@ -191,7 +191,7 @@ Public Class frmMainMenu
         ' Read again after the possible insert so Rows(0) exists; column 1 holds the key, under
         ' which frmAttachmentEdit looks the stored path up again.
         ds = clsDatabaseFunctions.DefaultGetDataset("Document Path")
-        gstrSavePath = CStr(ds.Tables(0).Rows(0).Item(1))
+        gstrSavePathKey = CStr(ds.Tables(0).Rows(0).Item(1))
 
         ds = clsDatabaseFunctions.DefaultGetDataset("State")
         If ds.Tables(0).Rows.Count < 1 Then

@@ -25,10 +25,10 @@ Public Class frmOutcome
 
     Private Function ValidateOutcomeWhenInsert() As Boolean
         Try
-            Dim dstValuesInTableFacility As New DataSet
-            dstValuesInTableFacility = OutcomeGetDatasetByOutcomeName(txtOutcome.Text)
+            Dim dstOutcome As New DataSet
+            dstOutcome = OutcomeGetDatasetByOutcomeName(txtOutcome.Text)
             ' Any existing row with this name blocks the insert.
-            If dstValuesInTableFacility.Tables(0).Rows.Count > 0 Then
+            If dstOutcome.Tables(0).Rows.Count > 0 Then
                 Return False
             Else : Return True
             End If
@@ -42,11 +42,11 @@ Public Class frmOutcome
 
     Private Function ValidateOutcomeWhenUpdate() As Boolean
         Try
-            Dim dstValuesInTableFacility As New DataSet
-            dstValuesInTableFacility = OutcomeGetDatasetByOutcomeName(txtOutcome.Text)
+            Dim dstOutcome As New DataSet
+            dstOutcome = OutcomeGetDatasetByOutcomeName(txtOutcome.Text)
             ' The entry being edited may already hold its own name, so only a match on another
             ' entry is rejected.
-            If dstValuesInTableFacility.Tables(0).Select("OutcomeID <> " & gOutcomeID).Length > 0 Then
+            If dstOutcome.Tables(0).Select("OutcomeID <> " & gOutcomeID).Length > 0 Then
                 Return False
             Else : Return True
             End If
@@ -59,7 +59,7 @@ Public Class frmOutcome
 
     Private Sub InsertOutcome(ByVal strOutcomeDescription As String, ByVal blnIsActive As Boolean)
         Try
-            Dim lngInsertedOutcomeID As Boolean
+            Dim blnInsertSuccess As Boolean
             '==============================================================================
             'validation check
             '==============================================================================
@@ -76,8 +76,8 @@ Public Class frmOutcome
             'insert record
             '==============================================================================
             If ValidateOutcomeWhenInsert() = True Then
-                lngInsertedOutcomeID = OutcomeInsert(strOutcomeDescription, blnIsActive)
-                If lngInsertedOutcomeID Then
+                blnInsertSuccess = OutcomeInsert(strOutcomeDescription, blnIsActive)
+                If blnInsertSuccess Then
                     lblMessage.Text = "Outcome has been added."
                 Else
                     MsgBox("Error inserting outcome")

@@ -36,24 +36,24 @@ Public Class frmPrivilegeView
         Select Case strSelectedTab
             Case "Insert"
                 gPrivilegeID = 0
-                Dim FormStaff As New frmPrivilegeEdit()
+                Dim frmEdit As New frmPrivilegeEdit()
                 ' ShowDialog blocks until the edit form closes, so the grid refresh below sees its
                 ' changes.
-                FormStaff.ShowDialog()
-                FormStaff.Dispose()
+                frmEdit.ShowDialog()
+                frmEdit.Dispose()
             Case "Update"
                 If dg.ActiveRow Is Nothing Then Exit Select
-                Dim intRow As Object = dg.ActiveRow.Cells(0).Value
+                Dim ActiveId As Object = dg.ActiveRow.Cells(0).Value
                 Try
-                    gPrivilegeID = CInt(intRow)
+                    gPrivilegeID = CInt(ActiveId)
                 Catch ex As Exception
                     ' A cell value that cannot convert falls back to 0, the same ID used for
                     ' Insert.
                     gPrivilegeID = 0
                 End Try
-                Dim FormStaff As New frmPrivilegeEdit()
-                FormStaff.ShowDialog()
-                FormStaff.Dispose()
+                Dim frmEdit As New frmPrivilegeEdit()
+                frmEdit.ShowDialog()
+                frmEdit.Dispose()
             Case "Delete"
                 Dim msg As Object = MsgBox("Are you sure you want to delete Privileges?", vbOKCancel, "Deleting Privileges")
                 Select Case msg

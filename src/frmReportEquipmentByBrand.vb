@@ -2,7 +2,7 @@ Public Class frmReportEquipmentByBrand
 
 #Region "Form Functions and Subroutines"
 
-    Private Sub frmReportEquipmentBybrand_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmReportEquipmentByBrand_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         PopulateDg()
 

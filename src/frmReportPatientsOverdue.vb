@@ -24,9 +24,9 @@ Public Class frmReportPatientsOverdue
 
         Try
 
-            Dim datsData As DataSet = clsDatabaseFunctions.SiteGetDataset("", True)
+            Dim dsSites As DataSet = clsDatabaseFunctions.SiteGetDataset("", True)
 
-            Me.cmbSite.DataSource = datsData
+            Me.cmbSite.DataSource = dsSites
             Me.cmbSite.ValueMember = "SiteID"
             Me.cmbSite.DisplayMember = "SiteDescription"
 
@@ -57,9 +57,9 @@ Public Class frmReportPatientsOverdue
 
         Try
 
-            Dim datsData As DataSet = clsDatabaseFunctions.PatientStageGetDatasetOverdue(blnFilterDate, dDateFrom, dDateTo, blnFilterSite, strSite)
+            Dim dsPatients As DataSet = clsDatabaseFunctions.PatientStageGetDatasetOverdue(blnFilterDate, dDateFrom, dDateTo, blnFilterSite, strSite)
 
-            dgDisplay.DataSource = datsData.Tables(0).DefaultView
+            dgDisplay.DataSource = dsPatients.Tables(0).DefaultView
 
             dgDisplay.DataBind()
 

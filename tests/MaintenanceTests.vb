@@ -165,7 +165,7 @@ Public Class MaintenanceTests
         ' The program starts with no contact chosen; the Attachment Type page leaves the last type
         ' it updated in gAttachmentTypeID.
         gContactID = 0
-        gAttachmentForiegnID = 0
+        gAttachmentForeignID = 0
         clsDatabaseFunctions.AttachmentTypeInsert(Tag & "old")
         Dim oldType As Integer = CInt(One(clsDatabaseFunctions.AttachmentTypeGetDataset(Tag & "old", True))("AttachmentTypeID"))
         gAttachmentTypeID = oldType
@@ -305,7 +305,7 @@ Public Class MaintenanceTests
             clsDatabaseFunctions.MachineInsert(Tag & "m", True) And clsDatabaseFunctions.HumidifierInsert(Tag & "h", True) And
             clsDatabaseFunctions.AddressTypeInsert(Tag & "a", True) And clsDatabaseFunctions.AttachmentInsert(Tag & "f", 0, 0) And
             clsDatabaseFunctions.PrivilegeInsert(1, Tag & "p"))
-        gAttachmentForiegnID = 0
+        gAttachmentForeignID = 0
         ' The lookup pages answer Update with a message; the others do nothing, for Delete too
         ' where the page shows it.
         For Each key As String In {"Stage", "Outcome", "Machine", "Humidifier", "Address Type", "Attachment", "Privileges"}
@@ -327,7 +327,7 @@ Public Class MaintenanceTests
     <Fact>
     Public Sub Rule_DeleteOfAnAttachmentAnotherUserRemoved_SaysItCannotBeCompleted()
         Dim seen As New List(Of String)
-        gAttachmentForiegnID = 0
+        gAttachmentForeignID = 0
         Assert.True(clsDatabaseFunctions.AttachmentInsert(Tag & "gone", 0, 0))
         OnPage(Of frmAttachmentView)("Attachment",
             Sub(page)

@@ -42,8 +42,8 @@ Public Class StartTests
         Assert.Equal(1, exactly(StateGetDataset("N.T."), "StateName", "N.T."))
         Assert.Equal(1, exactly(CountryGetDataset("Aus", "Australia"), "CountryName", "Australia"))
         Assert.Equal(1, exactly(DefaultGetDataset("State"), "DefaultKey", "State"))
-        ' gstrSavePath holds the key under which the document path is stored.
-        Assert.Equal(Application.LocalUserAppDataPath, One(DefaultGetDataset(gstrSavePath))("DefaultValue"))
+        ' gstrSavePathKey holds the key under which the document path is stored.
+        Assert.Equal(Application.LocalUserAppDataPath, One(DefaultGetDataset(gstrSavePathKey))("DefaultValue"))
     End Sub
 
     <Fact>
