@@ -1414,7 +1414,7 @@ Public Class clsDatabaseFunctions
         Try
             ' The generated row takes ForeignID first, then the file name, then the type, which is
             ' not the order of this method's parameters. Keep that order if the call is edited.
-            odtLocal.xAttachment.AddxAttachmentRow(CInt(intForeignID), strAttachmentFileName, CInt(intAttachmentTypeID))
+            odtLocal.xAttachment.AddxAttachmentRow(intForeignID, strAttachmentFileName, intAttachmentTypeID)
             dtaLocal.Update(odtLocal)
             tnsLocal.Commit()
 
@@ -1438,7 +1438,7 @@ Public Class clsDatabaseFunctions
             dtaLocal.Fill(odtLocal, intAttachmentID)
             odtLocal.xAttachment(0).AttachmentFileName = strAttachmentFileName
             odtLocal.xAttachment(0).AttachmentTypeID = intAttachmentTypeID
-            odtLocal.xAttachment(0).ForeignID = CInt(intForeignID)
+            odtLocal.xAttachment(0).ForeignID = intForeignID
             dtaLocal.Update(odtLocal)
             tnsLocal.Commit()
 

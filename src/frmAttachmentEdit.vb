@@ -16,7 +16,7 @@ Public Class frmAttachmentEdit
     Private Sub PopulateAttachmentType()
 
         Try
-            Dim dsType As New DataSet
+            Dim dsType As DataSet
 
             dsType = clsDatabaseFunctions.AttachmentTypeGetDataset("", True)
 

@@ -28,8 +28,7 @@ Public Class frmCompanyView
     End Sub
 
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
-        Dim strCaption As String = e.Item.Text
-        Select Case strCaption
+        Select Case e.Item.Text
             Case "Insert"
                 ApplicationVariables.gCompanyID = 0
                 Dim frm As New frmCompanyEdit

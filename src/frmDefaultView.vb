@@ -32,8 +32,7 @@ Public Class frmDefaultView
                 Try
                     ' ActiveRow is Nothing when no row is selected, so reading the key throws and
                     ' the ID falls back to 0, the same value Insert uses.
-                    Dim KeyValue = dg.ActiveRow.Cells.Item(0).Value
-                    ApplicationVariables.gDefaultID = KeyValue
+                    ApplicationVariables.gDefaultID = dg.ActiveRow.Cells.Item(0).Value
                 Catch ex As Exception
                     ApplicationVariables.gDefaultID = 0
                 End Try
@@ -47,8 +46,7 @@ Public Class frmDefaultView
                         Dim Ds As New DeKlaritPatientTracking.xDefaultsDataSet
                         Dim DA As New DeKlaritPatientTracking.xDefaultsDataAdapter
                         Try
-                            Dim KeyValue = dg.ActiveRow.Cells.Item(0).Value
-                            DA.Fill(Ds, KeyValue)
+                            DA.Fill(Ds, dg.ActiveRow.Cells.Item(0).Value)
                             ' If no row is selected or Fill returns no row, this throws and the
                             ' Catch shows that the delete could not be done.
                             Ds.xDefaults(0).Delete()

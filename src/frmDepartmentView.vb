@@ -23,10 +23,9 @@ Public Class frmDepartmentView
     End Sub
 
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
-        Dim strCaption As String = e.Item.Text
         ' Items are matched by their Text, not their Key, so renaming a caption in the designer
         ' stops its branch from running.
-        Select Case strCaption
+        Select Case e.Item.Text
             Case "Insert"
                 ApplicationVariables.gDepartmentID = 0
                 Dim frm As New frmDepartmentEdit

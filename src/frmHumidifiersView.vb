@@ -17,11 +17,10 @@ Public Class frmHumidifiersView
 
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
         Dim frm As frmHumidifier
-        Dim strButton As String = e.Item.Text
 
         ' Matches on the item's Text rather than its Key, so renaming the caption in the designer
         ' stops the button from working.
-        Select Case strButton
+        Select Case e.Item.Text
             Case "Insert"
                 ' Insert passes 0 where Update passes a row's ID; the value is set before the
                 ' dialog is created.

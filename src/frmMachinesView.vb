@@ -9,9 +9,7 @@ Public Class frmMachinesView
 
         ' Branches on the item's display Text, not its Key, so renaming "Insert" or "Update" in
         ' the designer stops that branch from running.
-        Dim s As String = e.Item.Text
-
-        Select Case s
+        Select Case e.Item.Text
             Case "Insert"
                 gMachineID = 0
                 Dim f As New frmMachine

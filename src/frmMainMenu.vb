@@ -25,7 +25,7 @@ Public Class frmMainMenu
             ' drops the last dotted part, so "Tracking.App" becomes "Tracking".
             strTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
-        Me.Text = String.Format("{0}", strTitle)
+        Me.Text = strTitle
 
         ShowPage("Patient")
 

@@ -25,7 +25,7 @@ Public Class frmOutcome
 
     Private Function ValidateOutcomeWhenInsert() As Boolean
         Try
-            Dim dstOutcome As New DataSet
+            Dim dstOutcome As DataSet
             dstOutcome = OutcomeGetDatasetByOutcomeName(txtOutcome.Text)
             ' Any existing row with this name blocks the insert.
             If dstOutcome.Tables(0).Rows.Count > 0 Then
@@ -42,7 +42,7 @@ Public Class frmOutcome
 
     Private Function ValidateOutcomeWhenUpdate() As Boolean
         Try
-            Dim dstOutcome As New DataSet
+            Dim dstOutcome As DataSet
             dstOutcome = OutcomeGetDatasetByOutcomeName(txtOutcome.Text)
             ' The entry being edited may already hold its own name, so only a match on another
             ' entry is rejected.
@@ -127,7 +127,7 @@ Public Class frmOutcome
 
     Private Sub PopulateForm()
         Try
-            Dim dstOutcomeDetail As New DataSet
+            Dim dstOutcomeDetail As DataSet
 
             dstOutcomeDetail = OutcomeGetDatasetByOutcomeID(gOutcomeID)
 

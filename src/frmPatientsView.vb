@@ -140,7 +140,7 @@ Public Class frmPatientsView
 
             ' Any failure here is swallowed, which leaves the banner in whatever state it had
             ' before.
-            dstPatient = clsDatabaseFunctions.PatientStageGetDatasetOverdue(False, Date.MinValue, Date.MinValue, False, CStr(-1))
+            dstPatient = clsDatabaseFunctions.PatientStageGetDatasetOverdue(False, Date.MinValue, Date.MinValue, False, "-1")
             If dstPatient.Tables(0).Rows.Count > 0 Then
                 ShowHideAlarm(True, "There are " & dstPatient.Tables(0).Rows.Count & " patients with overdue stages!")
             Else
@@ -155,10 +155,9 @@ Public Class frmPatientsView
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
         ' Items are matched on their Text, not their Key. Renaming an item's text in the designer
         ' stops its branch from running.
-        Dim strtext As String = e.Item.Text
 
         Dim frmEdit As frmPatientEdit
-        Select Case strtext
+        Select Case e.Item.Text
             Case "Insert"
                 ' The edit form gets its patient through the global gPatientID, so it must be set
                 ' before the form is created. Insert passes 0.

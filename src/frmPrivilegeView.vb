@@ -32,8 +32,7 @@ Public Class frmPrivilegeView
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemEventArgs) Handles UltraExplorerBar1.ItemClick
         ' Branches on the item's display Text, not its Key, so renaming an item's Text in the
         ' designer changes which branch runs.
-        Dim strSelectedTab As String = e.Item.Text
-        Select Case strSelectedTab
+        Select Case e.Item.Text
             Case "Insert"
                 gPrivilegeID = 0
                 Dim frmEdit As New frmPrivilegeEdit()

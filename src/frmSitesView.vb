@@ -8,10 +8,9 @@ Public Class frmSitesView
 
     Private Sub UltraExplorerBar1_ItemClick(ByVal sender As Object, ByVal e As ItemEventArgs) Handles UltraExplorerBar1.ItemClick
         Dim frm As frmSite
-        Dim str As String = e.Item.Text
         ' Matches the item's display Text, not its Key, so renaming an item's text breaks this
         ' branch.
-        Select Case str
+        Select Case e.Item.Text
             Case "Insert"
                 ' gSiteID must be set before frmSite is created, so this screen passes 0 for
                 ' Insert and a row's SiteID for Update.
