@@ -1656,7 +1656,7 @@ Public Class clsDatabaseFunctions
             End If
 
 
-            ' Create the Adapater
+            ' Create the Adapter
             sqlDaMain = New SqlDataAdapter(sqlCmdMain)
             ' Create returning Dataset
             dstMain = New DataSet
@@ -1721,7 +1721,7 @@ Public Class clsDatabaseFunctions
             End If
 
 
-            ' Create the Adapater
+            ' Create the Adapter
             sqlDaMain = New SqlDataAdapter(sqlCmdMain)
             ' Create returning Dataset
             dstMain = New DataSet
@@ -1944,7 +1944,7 @@ Public Class clsDatabaseFunctions
             If blnFilterSite Then
                 sqlCmdMain.Parameters.AddWithValue("@Site", strSite)
             End If
-            ' Create the Adapater
+            ' Create the Adapter
             sqlDaMain = New SqlDataAdapter(sqlCmdMain)
             ' Create returning Dataset
             dstMain = New DataSet
@@ -2633,7 +2633,7 @@ Public Class clsDatabaseFunctions
 
 #End Region
 
-#Region " DTO SQL Patient Berling Pos "
+#Region " DTO SQL Patient Berlin Pos "
 
     Public Shared Function PatientBerlinPosGetDataset(ByVal longPatientID As Long) As DataSet
         Dim dtaLocal As vwPatientBerlinPosDataAdapter
@@ -2891,7 +2891,7 @@ Public Class clsDatabaseFunctions
     End Function
 #End Region
 
-#Region " Dtaset for reports "
+#Region " Dataset for reports "
 
     ' Equipment report
     Public Shared Function ReportGetDatasetEquipmentByBrand() As DataSet
@@ -2915,7 +2915,7 @@ Public Class clsDatabaseFunctions
             sqlConMain.Open()
             ' Create the SQL Command
             sqlCmdMain = New SqlCommand(strSQL, sqlConMain)
-            ' Create the Adapater
+            ' Create the Adapter
             sqlDaMain = New SqlDataAdapter(sqlCmdMain)
             ' Create returning Dataset
             dstMain = New DataSet

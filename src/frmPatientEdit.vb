@@ -193,7 +193,7 @@ Public Class frmPatientEdit
         Dim ds As DataSet
 
         Try
-            'get currrent details
+            'get current details
             ds = clsDatabaseFunctions.PatientGetDatasetByPatientID(ApplicationVariables.gPatientID)
 
             'populate fields
@@ -204,7 +204,7 @@ Public Class frmPatientEdit
                 decESS = ds.Tables(0).Rows(0)("PatientESS")
             End If
 
-            'Save if gennuinely changed
+            'Save if genuinely changed
             If decBMI <> Convert.ToDecimal(txtBMI.Text) Then clsDatabaseFunctions.PatientBMIInsert(ApplicationVariables.gPatientID, decBMI, Today())
             If decAHI <> Convert.ToDecimal(txtAHI.Text) Then clsDatabaseFunctions.PatientAHIInsert(ApplicationVariables.gPatientID, decAHI, Today())
             If decBerlinPos <> Convert.ToDecimal(txtBerlinPos.Text) Then clsDatabaseFunctions.PatientBerlinPosInsert(ApplicationVariables.gPatientID, decBerlinPos, Today())

@@ -17,8 +17,8 @@ Friend Module mdlLogging
     '******************************************************************
     '*  This is where you call any errors that occur within
     '*  your application. This routine will log it in the log table
-    '*  You could also added centralise email notification here and any
-    '*  other centralised error handing.
+    '*  You could also add centralised email notification here and any
+    '*  other centralised error handling.
     '******************************************************************
     Public Sub LogError(ByVal strDescription As String)
 
@@ -49,9 +49,9 @@ Friend Module mdlLogging
     '*              ExceptionHandler
     '* Version Number:  1.0
     '******************************************************************
-    '*  This is where to add functions relating to loggin errors of the
-    '*  of system crashing over all events. This can be expanded to save
-    '*  required required when unexpected events occure.
+    '*  This is where to add functions relating to logging errors of the
+    '*  system crashing over all events. This can be expanded to save
+    '*  what is required when unexpected events occur.
     '******************************************************************
     Public Sub ExceptionHandler(ByVal strDescription As String)
         Call WriteLogFile(strDescription)
