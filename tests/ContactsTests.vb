@@ -1,8 +1,7 @@
 Imports clsDatabaseFunctions
 
 ''' <summary>
-''' The Customers, Suppliers and Employees pages (frmCompanyView) and Company Information
-''' (issue 8).
+''' The Customers, Suppliers and Employees pages (frmCompanyView) and Company Information.
 ''' </summary>
 Public Class ContactsTests
 
@@ -10,7 +9,7 @@ Public Class ContactsTests
     Private ReadOnly Tag As String = "con" & Guid.NewGuid().ToString("N").Substring(0, 8)
 
     <Fact>
-    Public Sub Job1_Customers_AddedFoundEditedAndDeletedOnThePage()
+    Public Sub Customers_AddedFoundEditedAndDeletedOnThePage()
         Dim loaded As String() = Nothing
         Dim found, shownAfterDelete As Integer
         OnPage(Of frmCompanyView)("Customers",
@@ -45,7 +44,7 @@ Public Class ContactsTests
     End Sub
 
     <Fact>
-    Public Sub Job2_CompanyInformation_FirstSaveCreatesTheOwnersCompany_LaterSavesUpdateIt()
+    Public Sub CompanyInformation_FirstSaveCreatesTheOwnersCompany_LaterSavesUpdateIt()
         Dim shown As New List(Of String)
         For Each name As String In {Tag & "own", Tag & "own2"}
             OnPage(Of frmCompanyInfoView)("Company Information",

@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>
 ''' The maintenance and defaults pages that frmMainMenu.ShowPage opens, their edit dialogs, and
-''' attachments (issue 6).
+''' attachments.
 ''' </summary>
 Public Class MaintenanceTests
 
@@ -10,7 +10,7 @@ Public Class MaintenanceTests
     Private ReadOnly Tag As String = "mnt" & Guid.NewGuid().ToString("N").Substring(0, 8)
 
     <Fact>
-    Public Sub Job1_SitesStagesOutcomesMachinesHumidifiers_AddedOnTheirPages_AndEditedByDoubleClick()
+    Public Sub SitesStagesOutcomesMachinesHumidifiers_AddedOnTheirPages_AndEditedByDoubleClick()
         OnPage(Of frmSitesView)("Site",
             Sub(page)
                 Ui.OnDialog(Of frmSite)(Sub(f) SaveText(f.txtSite, Tag & "site", f.btnSaveExit))
@@ -48,7 +48,7 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub Job2_Privileges_AddedAndEditedOnThePage()
+    Public Sub Privileges_AddedAndEditedOnThePage()
         Dim loaded As Object() = Nothing
         OnPage(Of frmPrivilegeView)("Privileges",
             Sub(page)
@@ -74,7 +74,7 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub Job3_Departments_AddedAndEditedOnThePage()
+    Public Sub Departments_AddedAndEditedOnThePage()
         Dim loaded As String() = Nothing
         OnPage(Of frmDepartmentView)("Departments",
             Sub(page)
@@ -98,7 +98,7 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub Job4_AddressTypes_AddedShownAndRenamedOnThePage()
+    Public Sub AddressTypes_AddedShownAndRenamedOnThePage()
         Dim loaded As String = Nothing
         OnPage(Of frmAddressTypeView)("Address Type",
             Sub(page)
@@ -118,7 +118,7 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub Job5_Defaults_AddedAndEditedOnThePage()
+    Public Sub Defaults_AddedAndEditedOnThePage()
         Dim loaded As String() = Nothing
         OnPage(Of frmDefaultView)("Defaults",
             Sub(page)
@@ -158,7 +158,7 @@ Public Class MaintenanceTests
     End Sub
 
     <Fact>
-    Public Sub Job6_Attachments_AddedWithANewTypeFromThePage_AndUpdatedKeepingTheirStoredFile()
+    Public Sub Attachments_AddedWithANewTypeFromThePage_AndUpdatedKeepingTheirStoredFile()
         Dim source As String = NewFile()
         Dim typeListed As Boolean
         Dim loaded As String() = Nothing

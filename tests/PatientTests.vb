@@ -8,7 +8,7 @@ Imports clsDatabaseFunctions
 Public Class PatientTests
 
     <Fact>
-    Public Sub Job1_PatientList_FiltersOnSearch_AndItsOverdueBannerOpensTheOverduePage()
+    Public Sub PatientList_FiltersOnSearch_AndItsOverdueBannerOpensTheOverduePage()
         Dim site As String = NewSite(), stage As String = U("Stage"), outcome As String = U("Outcome"), hidden As String = U("Site")
         Assert.True(StageInsert(stage, True) And OutcomeInsert(outcome, True) And SiteInsert(hidden, False))
         Dim staged As Long = NewPatient(site), other As Long = NewPatient(site), inactive As Long = NewPatient(site, active:=False)
@@ -60,7 +60,7 @@ Public Class PatientTests
     End Sub
 
     <Fact>
-    Public Sub Job1_PatientList_ExportsItsStageRows_AndSaysWhenThereIsNoRecord()
+    Public Sub PatientList_ExportsItsStageRows_AndSaysWhenThereIsNoRecord()
         Dim site As String = NewSite(), id As Long = NewPatient(site)
         Assert.True(PatientStageInsert(id, 0, Today, Today.AddDays(30), 0, ""))
         Dim seen As New List(Of String), file As String = Nothing
@@ -87,7 +87,7 @@ Public Class PatientTests
     End Sub
 
     <Fact>
-    Public Sub Job2_NewPatient_SavedFromInsert_IsStoredAndCanGetStages()
+    Public Sub NewPatient_SavedFromInsert_IsStoredAndCanGetStages()
         Dim site As String = NewSite(), first As String = U("First")
         Dim stageEnabled As Boolean, listed As List(Of Long) = Nothing
 
@@ -158,7 +158,7 @@ Public Class PatientTests
     End Sub
 
     <Fact>
-    Public Sub Job3_EditedPatient_LoadsEveryField_AndOnlyAChangedScoreGoesToItsHistory()
+    Public Sub EditedPatient_LoadsEveryField_AndOnlyAChangedScoreGoesToItsHistory()
         Dim site As String = NewSite(), id As Long = NewPatient(site)
         Dim loaded As Object() = Nothing
 
@@ -213,7 +213,7 @@ Public Class PatientTests
     End Sub
 
     <Fact>
-    Public Sub Job4_Stages_AddedFromTheEditForm_TheNewestIsCurrent_AndRemoveDeletesTheSelectedOne()
+    Public Sub Stages_AddedFromTheEditForm_TheNewestIsCurrent_AndRemoveDeletesTheSelectedOne()
         Dim site As String = NewSite(), id As Long = NewPatient(site)
         Dim newer As String = U("Stage"), older As String = U("Stage"), outcome As String = U("Outcome")
         Assert.True(StageInsert(newer, True) And StageInsert(older, True) And OutcomeInsert(outcome, True))
@@ -354,7 +354,7 @@ Public Class PatientTests
     End Sub
 
     <Fact>
-    Public Sub Job5_TrialVisits_TheAddRowInsertsAVisit_ThatAnEditThenUpdates_AndTheSummaryIsSaved()
+    Public Sub TrialVisits_TheAddRowInsertsAVisit_ThatAnEditThenUpdates_AndTheSummaryIsSaved()
         Dim site As String = NewSite(), id As Long = NewPatient(site), machine As Long = NewMachine(), humidifier As String = U("Hum")
         Dim machineName As String = CStr(One(MachineGetDatasetByMachineID(machine))("MachineName"))
         Assert.True(HumidifierInsert(humidifier, True))
@@ -484,7 +484,7 @@ Public Class PatientTests
     End Sub
 
     <Fact>
-    Public Sub Job6_ScoreHistories_ListThePatientsEntries_AndRemoveDeletesTheSelectedOne()
+    Public Sub ScoreHistories_ListThePatientsEntries_AndRemoveDeletesTheSelectedOne()
         Dim id As Long = NewPatient()
         Dim inserts() As Func(Of Long, Decimal, DateTime, Boolean) = {AddressOf PatientBMIInsert, AddressOf PatientAHIInsert, AddressOf PatientESSInsert, AddressOf PatientBerlinPosInsert}
         Dim lists() As Func(Of Long, DataSet) = {AddressOf PatientBMIGetDataset, AddressOf PatientAHIGetDataset, AddressOf PatientESSGetDataset, AddressOf PatientBerlinPosGetDataset}
