@@ -1,7 +1,7 @@
 Public Class frmPatientEdit
     ''' <summary>
-    ''' These hold the newest stage found by SetPatientCurrentStageDetails. They keep their previous
-    ''' values when the patient has no stages.
+    ''' These hold the newest stage found by SetPatientCurrentStageDetails. They are emptied when the
+    ''' patient has no stages.
     ''' </summary>
     Dim CurrentStageDescription As String = ""
     Dim CurrentStageOutcome As String = ""
@@ -70,6 +70,9 @@ Public Class frmPatientEdit
             If ds.Tables(0).Rows.Count > 0 Then
                 CurrentStageDescription = ds.Tables(0).Rows(0)("StageDescription").ToString()
                 CurrentStageOutcome = ds.Tables(0).Rows(0)("OutcomeDescription").ToString()
+            Else
+                CurrentStageDescription = ""
+                CurrentStageOutcome = ""
             End If
         Catch ex As Exception
             MsgBox("SetPatientCurrentStageDetails : " & ex.Message)

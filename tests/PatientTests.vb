@@ -333,6 +333,31 @@ Public Class PatientTests
     End Sub
 
     <Fact>
+    Public Sub Rule_RemovingTheOnlyStageAddedInTheOpenForm_LeavesNoCurrentStage()
+        Dim id As Long = NewPatient(), stage As String = U("Stage"), outcome As String = U("Outcome")
+        Assert.True(StageInsert(stage, True) And OutcomeInsert(outcome, True))
+        Dim shown As String() = Nothing
+
+        OnPatientEdit(id,
+            Sub(f)
+                Ui.OnDialog(Of frmPatientStage)(
+                    Sub(s)
+                        s.cmbStage.Text = stage
+                        s.cmbOutcome.Text = outcome
+                        s.btnSaveExit.PerformClick()
+                    End Sub)
+                f.btnUpdateStage.PerformClick()
+                ClickRow(f.dgStage, stage, 5)
+                f.btnRemove.PerformClick()
+                shown = {f.lblCurrentStage.Text, f.lblCurrentStageOutcome.Text}
+            End Sub)
+
+        Assert.Equal({"", ""}, shown)
+        Dim row As DataRow = One(PatientGetDatasetByPatientID(id))
+        Assert.Equal({"", ""}, {CStr(row("PatientCurrentStage")), CStr(row("PatientCurrentStageOutcome"))})
+    End Sub
+
+    <Fact>
     Public Sub Rule_NewestStageWithNoOutcomeOnRecord_IsMadeCurrentWithABlankOutcome()
         Dim id As Long = NewPatient(), newest As String = U("Stage"), older As String = U("Stage"), outcome As String = U("Outcome")
         Assert.True(StageInsert(newest, True) And StageInsert(older, True) And OutcomeInsert(outcome, True))
